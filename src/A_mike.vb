@@ -1,0 +1,28 @@
+Option Strict Off
+Option Explicit On
+
+Module A_mike
+    Private Const LENCMDS As Integer = 512
+    Private Const LENERROR As Integer = 256
+    Private szCmds As String   '送信ストリング
+    Private szError As String   'エラー文字列
+    '
+    Public Declare Function CopyFile Lib "kernel32" Alias "CopyFileA" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal bFailIfExists As Long) As Long
+    '
+    Public Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Long, ByVal hwndCallback As Long) As Long
+    Public Declare Function mciGetErrorString Lib "winmm.dll" Alias "mciGetErrorStringA" (ByVal dwError As Long, ByVal lpstrBuffer As String, ByVal uLength As Long) As Long
+    Public Declare Function GetUserName Lib "advapi32.dll" Alias "GetUserNameA" (ByVal lpBuffer As String, ByVal nSize As Long) As Long
+
+    ''' <summary>
+    ''' Returns the Windows logon name of the current user, cut at the first null character the call
+    ''' writes into the buffer.
+    ''' </summary>
+    Public Function UserName() As String
+        Dim temp As String
+        ' The 255 spaces are the buffer the call fills, and the size passed is this same length.
+        temp = Space(255)
+        GetUserName(temp, Len(temp))
+        UserName = Left(temp, InStr(1, temp, vbNullChar) - 1)
+    End Function
+
+End Module
