@@ -302,7 +302,7 @@ ERR_EXIT:
         '使用期限を調べる
         wd = Today.AddDays(NM)
         ' The month and day are not zero-padded, and the server converts the string to a date.
-        strLimd = CStr(Year(wd)) & "-" & CStr(Month(wd)) & "-" & CStr(Day(wd))
+        strLimd = CStr(Year(wd)) & "-" & CStr(Month(wd)) & "-" & CStr(DateAndTime.Day(wd))
 
         '更新用データ
         strChar1 = "1" & "," & "0" & "," & "@userid,@sikicode,@limitdate" & "," & Slfreeflg & "," & "@usedid,@emailaddress,@startdate"

@@ -13,9 +13,9 @@ Public Class S_sp7
 
         Dim msgrc As VB.MsgBoxResult
         If A_start.CltureFlg Then
-            msgrc = MsgBox("Do you want to save your settings?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Confirmation")
+            msgrc = MsgBox("Do you want to save your settings?", MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo, "Confirmation")
         Else
-            msgrc = MsgBox("設定を登録しますか？", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "確認")
+            msgrc = MsgBox("設定を登録しますか？", MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo, "確認")
         End If
         If msgrc <> VB.MsgBoxResult.Yes Then Exit Sub
 
@@ -24,9 +24,9 @@ Public Class S_sp7
         up_data()
         Call KanSetA()
         If A_start.CltureFlg Then
-            msgrc = MsgBox("Saved.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Result")
+            msgrc = MsgBox("Saved.", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "Result")
         Else
-            msgrc = MsgBox("登録しました。", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "結果")
+            msgrc = MsgBox("登録しました。", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "結果")
         End If
         Me.Close()
         Exit Sub
@@ -34,9 +34,9 @@ Public Class S_sp7
 ' Any error while saving shows this message and closes the dialog.
 ERR_sbt:
         If A_start.CltureFlg Then
-            msgrc = MsgBox("Data is incorrect.", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Error")
+            msgrc = MsgBox("Data is incorrect.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation, "Error")
         Else
-            msgrc = MsgBox("データが不正です。", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "登録エラー")
+            msgrc = MsgBox("データが不正です。", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation, "登録エラー")
         End If
 
         Me.Close()
@@ -68,9 +68,9 @@ ERR_sbt:
         Dim i As Integer
         Dim msgrc As VB.MsgBoxResult
         If A_start.CltureFlg Then
-            msgrc = MsgBox("Do you want to default settings?", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "Confirmation")
+            msgrc = MsgBox("Do you want to default settings?", MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "Confirmation")
         Else
-            msgrc = MsgBox("設定を初期値にしますか?", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
+            msgrc = MsgBox("設定を初期値にしますか?", MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "確認")
         End If
         If msgrc <> VB.MsgBoxResult.Yes Then Exit Sub
 

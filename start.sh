@@ -1,0 +1,11 @@
+#!/bin/sh
+# Builds SLLOT7 and starts it under Mono, on Xvfb when no display is set.
+set -e
+cd "$(dirname "$0")"
+dotnet build src -v q -nologo
+if [ -z "$DISPLAY" ]; then
+    Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+    export DISPLAY=:99
+    sleep 1
+fi
+exec mono src/bin/Debug/net48/SLLOT7.exe
