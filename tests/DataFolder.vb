@@ -1,6 +1,4 @@
 ' Test helper: points the program's data folder at a fresh temporary directory, as A_start.Main does with MyDocuments.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Module DataFolder
     Function UseTempDataFolder() As String
         Dim root As String = Path.Combine(Path.GetTempPath(), "sllot7-" & Guid.NewGuid().ToString("N"))
