@@ -418,8 +418,8 @@ ERLHYO:
         SND_DATA(1) = SllotDataFolder & "\stop1.wav"
         SND_DATA(2) = SllotDataFolder & "\reach1.wav"
         SND_DATA(3) = SllotDataFolder & "\fail1.wav"
-        SND_DATA(4) = SllotDataFolder & "\hit3.WAV"
-        SND_DATA(5) = SllotDataFolder & "\bighit1.WAV"
+        SND_DATA(4) = SllotDataFolder & "\hit3.wav"
+        SND_DATA(5) = SllotDataFolder & "\bighit1.wav"
         KanSet3()
 
         ' All ten entries are cleared first so that unset slots, here index 7, are written as
