@@ -261,7 +261,8 @@ Public Class DevForm
         Application.DoEvents()
         Thread.Sleep(500)
         Syori_04()
-        Close()
+        ' Mono raises Load and Shown before the dialog loop starts: the close waits for that loop.
+        BeginInvoke(New MethodInvoker(AddressOf Close))
     End Sub
 
     ''' <summary>

@@ -533,7 +533,8 @@ L0:
             A_main.KanriWrite()
 
         End If
-        Me.Close()
+        ' Mono raises Load and Shown before the dialog loop starts: the close waits for that loop.
+        BeginInvoke(New MethodInvoker(AddressOf Close))
 
     End Sub
 End Class

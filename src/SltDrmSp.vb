@@ -227,7 +227,7 @@ Public Class SltDrmSp
 
 
         FLEN = FileLen(SllotSagyouFolder & "\drmwork.bmp")
-        If Dir(SllotSagyouFolder & "\drmwork.bmp") <> "drmwork.bmp" Then
+        If Dir(SllotSagyouFolder & "\drmwork.bmp") = "" Then
 
             If CltureFlg Then
                 RET = MsgBox("Drum image is not set!", vbCritical, "ERROR")
@@ -1659,6 +1659,9 @@ ERROR_EXIT:
             BOTHYO("加速")
 
             DRM_Start()
+            ' Under Mono a modal form is disposed as soon as it closes; DoEvents would then swallow
+            ' the message that ends its dialog loop.
+            If IsDisposed Then Exit Sub
             Application.DoEvents()
             If RollOk = True Then
                 Exit Do

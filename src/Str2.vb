@@ -593,7 +593,8 @@ ErrRtn:
                 End If
                 If nn <> MsgBoxResult.Yes Then
                     DataHozi = True
-                    Me.Close()
+                    ' Mono raises Load and Shown before the dialog loop starts: the close waits for that loop.
+                    BeginInvoke(New MethodInvoker(AddressOf Close))
                 End If
             End If
 
