@@ -55,6 +55,7 @@ Module A_netuse
         ipadd3 = 113
         ipadd4 = 10
         strServerName = ipadd1 & "." & ipadd2 & "." & ipadd3 & "." & ipadd4 & ",1433" & "\SQLEXPRESS"
+        If Environ("SLLOT_SERVER") <> "" Then strServerName = Environ("SLLOT_SERVER") '管理サーバーの設定があればそちら
 
         strConA = ""
         strConA = "Server=" & strServerName & ";"
