@@ -161,16 +161,15 @@ FontEnd:
 
     Sub Init_DelFileFolder()
         Dim ThisFolder As String
-        Dim FileNameW As String
 
         'データーファイルの削除
-        ThisFolder = SllotDataFolder & "\"
+        ' Dir and Kill find the data files on Windows and on Linux alike, where the paths keep their
+        ' backslashes and every data file, those of sagyou too, is a name beside the folders.
+        ThisFolder = SllotDataFolder & "\*"
         If Dir(ThisFolder, FileAttribute.Normal) <> "" Then '初期状態は配置されていない
-            For Each foundFile As String In System.IO.Directory.GetFiles(ThisFolder, "*.*")
-                FileNameW = foundFile
-                File.Delete(FileNameW)
-            Next
+            Kill(ThisFolder)
         End If
+        If Dir(SllotSagyouFolder, FileAttribute.Directory) <> "" Then Directory.Delete(SllotSagyouFolder, True)
         ThisFolder = SllotDataFolder
         If Dir(ThisFolder, FileAttribute.Directory) <> "" Then '初期状態は配置されていない
             ' Recursive delete also removes the sagyou subfolder and its contents.

@@ -1,6 +1,6 @@
 ' Test helper: answers the program's message boxes while a job runs, so the job goes through its own dialogs.
 ' Each box takes the next queued answer (Yes when none is left); its title is kept in Titles. A form named in
-' OnShown gets its action once it is the active form.
+' OnShown, first seen while it loads, gets its action once it is shown.
 Module Dialogs
     Public Titles As New List(Of String)
     Public Answers As New Queue(Of DialogResult)
@@ -16,6 +16,12 @@ Module Dialogs
         Pump.Start()
     End Sub
 
+    ' Shows a screen as its menu item does and runs the action once the screen's dialog loop runs.
+    Sub ShowAndDo(screen As Form, action As Action)
+        AddHandler screen.Shown, Sub() screen.BeginInvoke(action)
+        screen.ShowDialog()
+    End Sub
+
     Private Sub Pump_Tick(sender As Object, e As EventArgs) Handles Pump.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible Then Continue For
@@ -25,10 +31,9 @@ Module Dialogs
                 Return
             End If
             Dim act As Action(Of Form) = Nothing
-            If f Is Form.ActiveForm AndAlso OnShown.TryGetValue(f.Name, act) Then
+            If OnShown.TryGetValue(f.Name, act) Then
                 OnShown.Remove(f.Name)
-                f.BeginInvoke(act, f) ' after this tick: Mono holds a timer while its tick runs
-                Return
+                AddHandler f.Shown, Sub() f.BeginInvoke(act, f)
             End If
         Next
     End Sub

@@ -18,12 +18,11 @@ Public Class LicenceTests
         UserID = "SampleID" : IDnum = False
         StartAnswering()
         Using screen As New S_id
-            Dialogs.OnShown("S_id") = Sub(f)
-                                          screen.TXT1.Text = "abcd1234"
-                                          screen.TXT2.Text = "user@example.com"
-                                          screen.CmdUpd.PerformClick()
-                                      End Sub
-            screen.ShowDialog()
+            ShowAndDo(screen, Sub()
+                                  screen.TXT1.Text = "abcd1234"
+                                  screen.TXT2.Text = "user@example.com"
+                                  screen.CmdUpd.PerformClick()
+                              End Sub)
         End Using
         Assert.False(IDnum)
         Assert.Equal("SampleID", UserID)
