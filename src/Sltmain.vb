@@ -240,9 +240,10 @@ Public Class Sltmain
                 ' 6 is the Yes result.
                 If ret = 6 Then
                     ' FcEnd makes every running drum loop exit at its next tick and makes DRM_Stop
-                    ' skip its result handling.
+                    ' skip its result handling; DRM_Start then closes the form once the loops have
+                    ' returned (under Mono a closed dialog is disposed at once, and the loops' DoEvents
+                    ' would swallow the message that ends it).
                     FcEnd = True
-                    Me.Close()
                 End If
             End If
         End If
