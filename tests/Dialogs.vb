@@ -5,10 +5,12 @@ Module Dialogs
     Public Titles As New List(Of String)
     Public Answers As New Queue(Of DialogResult)
     Public OnShown As New Dictionary(Of String, Action(Of Form))
+    Public CloseOnSight As New List(Of String)
+    Public FileToPick As String
     Private WithEvents Pump As Timer
 
     Sub StartAnswering(ParamArray replies() As DialogResult)
-        Titles.Clear() : Answers.Clear() : OnShown.Clear()
+        Titles.Clear() : Answers.Clear() : OnShown.Clear() : CloseOnSight.Clear()
         For Each r In replies
             Answers.Enqueue(r)
         Next
@@ -16,10 +18,37 @@ Module Dialogs
         Pump.Start()
     End Sub
 
+    ' The program's own form instances (My.Forms), the ones its menu shows.
+    ReadOnly Property Screens As Global.SLLOT7.My.MyProject.MyForms
+        Get
+            Return Global.SLLOT7.My.MyProject.Forms
+        End Get
+    End Property
+
+    ' Raises a control's mouse or key event as the user's input does.
+    Sub Raise(target As Control, inputEvent As String, args As EventArgs)
+        GetType(Control).GetMethod("On" & inputEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic,
+                                   Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
+    Function Mouse(button As MouseButtons, Optional delta As Integer = 0) As MouseEventArgs
+        Return New MouseEventArgs(button, 1, 5, 5, delta)
+    End Function
+
     ' Shows a screen as its menu item does and runs the action once the screen's dialog loop runs.
     Sub ShowAndDo(screen As Form, action As Action)
-        AddHandler screen.Shown, Sub() screen.BeginInvoke(action)
+        AddHandler screen.Shown, Sub() AfterShown(action)
         screen.ShowDialog()
+    End Sub
+
+    ' Runs the action from the dialog loop: Mono raises Shown before that loop starts.
+    Private Sub AfterShown(action As Action)
+        Dim once As New Timer With {.Interval = 10}
+        AddHandler once.Tick, Sub()
+                                  once.Dispose()
+                                  action()
+                              End Sub
+        once.Start()
     End Sub
 
     Private Sub Pump_Tick(sender As Object, e As EventArgs) Handles Pump.Tick
@@ -30,10 +59,20 @@ Module Dialogs
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
                 Return
             End If
+            If f.GetType().Name = "DialogForm" Then ' Mono's file dialog: type the file name, press Open
+                f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileToPick
+                CType(f.AcceptButton, Button).PerformClick()
+                Return
+            End If
+            If CloseOnSight.Contains(f.Name) Then
+                Titles.Add(f.Name)
+                f.Close()
+                Return
+            End If
             Dim act As Action(Of Form) = Nothing
             If OnShown.TryGetValue(f.Name, act) Then
                 OnShown.Remove(f.Name)
-                AddHandler f.Shown, Sub() f.BeginInvoke(act, f)
+                AddHandler f.Shown, Sub() AfterShown(Sub() act(f))
             End If
         Next
     End Sub

@@ -3,12 +3,7 @@ Public Class WipeTests
     ' first-start setup made, so the next start is a first start.
     <Fact>
     Sub WipeRemovesTheWholeDataSet()
-        Dim root As String = UseTempDataFolder()
-        MkDir(SllotDataFolder)
-        MkDir(SllotSagyouFolder)
-        Using setup As New DevForm
-            setup.ShowDialog()
-        End Using
+        Dim root As String = NewDataSet()
         FileCopy(CkPath(1), SllotSagyouFolder & "\drmwork.bmp")
         Init_DelFileFolder()
         Assert.Empty(Directory.GetFileSystemEntries(root))

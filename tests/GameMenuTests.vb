@@ -1,0 +1,71 @@
+Public Class GameMenuTests
+    ' After the first registration: short spins and logging on.
+    Private Sub ReadyToPlay()
+        RegisteredDataSet()
+        KanRead1()
+        停止時間 = 1 : リーチ時間 = 1 : アタリ静止時間 = 0 : ハズレ静止時間 = 0
+        KanSet1()
+        KanReadB()
+        LogUse = True
+        KanSetB()
+    End Sub
+
+    ' Play (MN001 -> Sltmain): a click on the drums starts them, the draw takes one lot from kakurnd1.dat and
+    ' logs it in sllotlog.dat, and the game closes.
+    <Fact>
+    Sub PlayDrawsOneLotAndLogsIt()
+        ReadyToPlay()
+        Dim game = Screens.Sltmain
+        ShowAndDo(game, Sub()
+                            game.AllControl_MouseDown(game.Drmg0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                            game.Close()
+                        End Sub)
+        RndSetRead()
+        Assert.Equal(99, 残本数)
+        Assert.Equal(1, KAK_OUT2 + ATASUU.Sum())
+        Assert.Equal(Len(New RTDATA), FileLen(LogFlname))
+    End Sub
+
+    ' Prize status (MN002 -> Ata_hyo): one row per prize, "count(won)".
+    <Fact>
+    Sub PrizeStatusShowsCountAndWon()
+        NewDataSet()
+        RndSetRead()
+        ATASUU(1) = 2
+        RndSetWrite()
+        AtahyoFlg = True
+        Dim rows As New List(Of String)
+        Dim status = Screens.Ata_hyo
+        ShowAndDo(status, Sub()
+                              rows.Add(status.HYO0.Text)
+                              rows.Add(status.HYO1.Text)
+                              rows.Add(status.HYO7.Visible.ToString())
+                              status.Close()
+                          End Sub)
+        Assert.EndsWith(" 1(0)", rows(0))
+        Assert.EndsWith(" 3(2)", rows(1))
+        Assert.Equal("False", rows(2))
+    End Sub
+
+    ' New game (MN003 -> Evset03): with the lock ticked, Go resets the won counts and odds and clears the log.
+    <Fact>
+    Sub NewGameResetsTheDraw()
+        NewDataSet()
+        RndSetRead()
+        ATASUU(2) = 2 : KAK_OUT2 = 5 : 残本数 = 93 : KAK_P1(2) = 0.03
+        RndSetWrite()
+        File.WriteAllText(LogFlname, "old records")
+        StartAnswering()
+        Dim newGame = Screens.Evset03
+        ShowAndDo(newGame, Sub()
+                               newGame.CK1.Checked = True
+                               newGame.CmdClr.PerformClick()
+                           End Sub)
+        RndSetRead()
+        Assert.Equal(0, ATASUU(2))
+        Assert.Equal(0, KAK_OUT2)
+        Assert.Equal(100, 残本数)
+        Assert.Equal(0.05F, KAK_P1(2))
+        Assert.Equal(0, FileLen(LogFlname))
+    End Sub
+End Class

@@ -1,0 +1,114 @@
+Public Class Setting2Tests
+    ' Winning image (S_sp2): a click on a slot picks an image, a middle click previews it in Ut01, Save writes kankyou5.dat.
+    <Fact>
+    Sub WinningImageIsSaved()
+        NewDataSet()
+        StartAnswering()
+        FileToPick = CkPath(29)
+        CloseOnSight.Add("Ut01")
+        Dim screen = Screens.S_sp2
+        ShowAndDo(screen, Sub()
+                              Raise(screen.PIC3, "MouseClick", Mouse(MouseButtons.Left))
+                              Raise(screen.PIC3, "MouseClick", Mouse(MouseButtons.Middle))
+                              screen.CmdUpd.PerformClick()
+                          End Sub)
+        Assert.Contains("Ut01", Titles)
+        AtaGam(3) = ""
+        KanRead5()
+        Assert.Equal(CkPath(29), AtaGam(3))
+    End Sub
+
+    ' Size/Position (S_spb): the wheel on the drums resizes them; Save writes kankyou7/g.dat and rebuilds the strip.
+    <Fact>
+    Sub DrumSizeIsSavedAndTheStripRebuilt()
+        NewDataSet()
+        StartAnswering()
+        KanriRead()
+        Dim size As Long = DRM_H
+        Dim screen = Screens.S_spb
+        ShowAndDo(screen, Sub()
+                              Raise(screen.PIC1, "MouseWheel", Mouse(MouseButtons.None, 120))
+                              screen.CmdUpd.PerformClick()
+                          End Sub)
+        KanReadG()
+        Assert.Equal(size + 5, DrmSizeValue)
+        Assert.False(DrmSizeA)
+        Using strip As New Bitmap(SllotSagyouFolder & "\drmwork.bmp")
+            Assert.Equal(size + 5, strip.Width)
+        End Using
+    End Sub
+
+    ' Background (S_spb_gam): a click picks the background image, Save writes kankyou7/k.dat.
+    <Fact>
+    Sub BackgroundIsSaved()
+        NewDataSet()
+        StartAnswering()
+        FileToPick = CkPath(30)
+        Dim screen = Screens.S_spb_gam
+        ShowAndDo(screen, Sub()
+                              Raise(screen.PICX, "MouseClick", Mouse(MouseButtons.Left))
+                              screen.CmdUpd.PerformClick()
+                          End Sub)
+        BackGamFNM = ""
+        KanRead7()
+        Assert.Equal(CkPath(30), BackGamFNM)
+    End Sub
+
+    ' Effect (S_sp6): frame use, intervals and blink are saved to kankyou9.dat.
+    <Fact>
+    Sub EffectSettingsAreSaved()
+        NewDataSet()
+        StartAnswering()
+        Dim screen = Screens.S_sp6
+        ShowAndDo(screen, Sub()
+                              screen.OP1.Checked = True
+                              screen.NUM4.Value = 12
+                              screen.NUM5.Value = 25
+                              screen.CmdUpd.PerformClick()
+                          End Sub)
+        WakuUse = False : WakuW = 0 : DINT9 = 0
+        KanRead9()
+        Assert.True(WakuUse)
+        Assert.Equal(12, WakuW)
+        Assert.Equal(25, DINT9)
+    End Sub
+
+    ' Speed (S_spa): Auto runs the calibration in SltDrmSp, which fills the speeds in; Save writes kankyouh.dat.
+    <Fact>
+    Sub CalibratedSpeedIsSaved()
+        RegisteredDataSet()
+        Dim screen = Screens.S_spa
+        Dim shown As String
+        ShowAndDo(screen, Sub()
+                              screen.CmdA.PerformClick()
+                              shown = screen.NUN1.Text & "/" & screen.NUN2.Text & "/" & screen.NUN3.Text
+                              screen.CmdUpd.PerformClick()
+                          End Sub)
+        回転間隔1 = 0 : 回転間隔2 = 0 : 回転間隔3 = 0
+        KanReadH()
+        Assert.Equal(回転間隔1 & "/" & 回転間隔1 + 1 & "/" & 回転間隔1 + 3, shown)
+        Assert.Equal(回転間隔1 + 3, 回転間隔3)
+        Assert.Contains(If(CltureFlg, "Automatic setting OK", "自動設定OK"), Titles)
+    End Sub
+
+    ' Remote (S_tr8, Japanese menu): the settings are saved to kankyouj.dat, but with the demo ID remote stays off.
+    <Fact>
+    Sub RemoteStaysOffWithTheDemoId()
+        NewDataSet()
+        StartAnswering()
+        UserID = "SampleID"
+        KanRead7()
+        GamTrsLv = 2
+        Dim screen = Screens.S_tr8
+        ShowAndDo(screen, Sub()
+                              screen.OPA1.Checked = True
+                              screen.TXT2.Text = "Party"
+                              screen.CmdUpd.PerformClick()
+                          End Sub)
+        RmtFlg = True : RmtEventName = ""
+        KanReadJ()
+        Assert.False(RmtFlg)
+        Assert.Equal("Party", RmtEventName)
+        Assert.Contains(If(CltureFlg, "Restriction", "制限"), Titles)
+    End Sub
+End Class
