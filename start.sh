@@ -11,4 +11,4 @@ if [ -z "$DISPLAY" ]; then
 fi
 stubs/Tds/start.sh
 export SLLOT_SERVER=127.0.0.1,14330
-exec mono src/bin/Debug/net48/SLLOT7.exe
+exec src/bin/Debug/net48/SLLOT7 src/bin/Debug/net48/SLLOT7.exe

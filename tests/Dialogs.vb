@@ -1,6 +1,6 @@
 ' Test helper: answers the program's message boxes while a job runs, so the job goes through its own dialogs.
 ' Each box takes the next queued answer (Yes when none is left); its title is kept in Titles. A form named in
-' OnShown, first seen while it loads, gets its action once it is shown.
+' OnShown gets its action once its own dialog loop runs: when it has been the only form up for a few ticks.
 Module Dialogs
     Public Titles As New List(Of String)
     Public Answers As New Queue(Of DialogResult)
@@ -8,6 +8,7 @@ Module Dialogs
     Public CloseOnSight As New List(Of String)
     Public FileToPick As String
     Private WithEvents Pump As Timer
+    Private quietTicks As Integer
 
     Sub StartAnswering(ParamArray replies() As DialogResult)
         Titles.Clear() : Answers.Clear() : OnShown.Clear() : CloseOnSight.Clear()
@@ -71,8 +72,12 @@ Module Dialogs
             End If
             Dim act As Action(Of Form) = Nothing
             If OnShown.TryGetValue(f.Name, act) Then
-                OnShown.Remove(f.Name)
-                AddHandler f.Shown, Sub() AfterShown(Sub() act(f))
+                quietTicks = If(Application.OpenForms.Cast(Of Form).Where(Function(o) o.Visible).Count() = 1, quietTicks + 1, 0)
+                If quietTicks >= 3 Then
+                    OnShown.Remove(f.Name)
+                    quietTicks = 0
+                    AfterShown(Sub() act(f))
+                End If
             End If
         Next
     End Sub
