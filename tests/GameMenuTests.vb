@@ -17,13 +17,60 @@ Public Class GameMenuTests
         ReadyToPlay()
         Dim game = Screens.Sltmain
         ShowAndDo(game, Sub()
-                            game.AllControl_MouseDown(game.Drmg0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                            game.AllControl_MouseDown(game.Drmg0, Mouse(MouseButtons.Left))
                             game.Close()
                         End Sub)
         RndSetRead()
         Assert.Equal(99, 残本数)
         Assert.Equal(1, KAK_OUT2 + ATASUU.Sum())
         Assert.Equal(Len(New RTDATA), FileLen(LogFlname))
+    End Sub
+
+    ' The draw's rules: a prize leaves the stock when it is drawn (確率調整, 確率変更計算), once the losses reach
+    ' their number the rest are prizes, and when the lots are used up the next start ends the game (CHECK_END).
+    <Fact>
+    Sub DrawEmptiesTheStockThenEnds()
+        ReadyToPlay()
+        RndSetInit()
+        For i = 1 To 7
+            HONSUU(i) = 0 : KAK_P1(i) = 0
+        Next
+        ZENSUU = 3 : KAK_OUT1 = 2 : 残本数 = 3 : KAK_P1(0) = 1 / 3
+        RndSetWrite()
+        UsrRndInit()
+        UsrRndWrite()
+        Dim game = Screens.Sltmain
+        ShowAndDo(game, Sub()
+                            For spin = 1 To 4
+                                game.AllControl_MouseDown(game.Drmg0, Mouse(MouseButtons.Left))
+                            Next
+                        End Sub)
+        Assert.True(game.IsDisposed)
+        Assert.Contains(If(CltureFlg, "End", "終了"), Titles)
+        RndSetRead()
+        Assert.Equal(1, ATASUU(0))
+        Assert.Equal(2, KAK_OUT2)
+        Assert.Equal(0, 残本数)
+        Assert.Equal(0F, KAK_P1(0))
+    End Sub
+
+    ' The trial limit: past 35 trial notices the next start resets the settings (first registration again) and
+    ' closes the game without a draw.
+    <Fact>
+    Sub TrialLimitResetsTheSettings()
+        ReadyToPlay()
+        IDnum = False
+        Dim game = Screens.Sltmain
+        ShowAndDo(game, Sub()
+                            GetType(Sltmain).GetField("TEST_cnt", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(game, 36)
+                            game.AllControl_MouseDown(game.Drmg0, Mouse(MouseButtons.Left))
+                        End Sub)
+        Assert.True(game.IsDisposed)
+        Assert.Contains(If(CltureFlg, "Trial Version Limitations", "試用版の制限"), Titles)
+        KanriRead()
+        Assert.True(初回登録)
+        RndSetRead()
+        Assert.Equal(100, 残本数)
     End Sub
 
     ' Prize status (MN002 -> Ata_hyo): one row per prize, "count(won)".

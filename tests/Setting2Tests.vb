@@ -54,6 +54,43 @@ Public Class Setting2Tests
         Assert.Equal(CkPath(30), BackGamFNM)
     End Sub
 
+    ' The extended background (S_spc_gam, preview in SltBfrmCK): an image per game state is saved to kankyouk.dat.
+    <Fact>
+    Sub ExtendedBackgroundsAreSaved()
+        NewDataSet()
+        StartAnswering()
+        FileToPick = CkPath(32)
+        CloseOnSight.Add("SltBfrmCK")
+        Dim screen = Screens.S_spc_gam
+        ShowAndDo(screen, Sub()
+                              Raise(screen.PIC0, "MouseClick", Mouse(MouseButtons.Middle))
+                              Raise(screen.PIC1, "MouseClick", Mouse(MouseButtons.Left))
+                              screen.CmdUpd.PerformClick()
+                          End Sub)
+        Assert.Contains("SltBfrmCK", Titles)
+        BkSpGamFl(1) = ""
+        KanReadK()
+        Assert.Equal(CkPath(32), BkSpGamFl(1))
+        Assert.Equal(ColorTranslator.ToOle(Color.White), FrmTrsColor)
+    End Sub
+
+    ' Size/Position with the extended background (S_spc): the wheel resizes the drums; Save writes kankyou7/g/k.dat.
+    <Fact>
+    Sub ExtendedDrumSizeIsSaved()
+        NewDataSet()
+        StartAnswering()
+        KanriRead()
+        Dim size As Long = DRM_H
+        Dim screen = Screens.S_spc
+        ShowAndDo(screen, Sub()
+                              Raise(screen.PIC1, "MouseWheel", Mouse(MouseButtons.None, -120))
+                              screen.CmdUpd.PerformClick()
+                          End Sub)
+        KanReadG()
+        Assert.Equal(size - 5, DrmSizeValue)
+        Assert.False(FormSizeA)
+    End Sub
+
     ' Effect (S_sp6): frame use, intervals and blink are saved to kankyou9.dat.
     <Fact>
     Sub EffectSettingsAreSaved()
