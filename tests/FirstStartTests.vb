@@ -3,11 +3,9 @@ Public Class FirstStartTests
     ' resources, the licence check refuses and the menu opens in trial mode after the first registration.
     <Fact>
     Sub FirstStartSetsUpAndOpensTheMenuInTrialMode()
-        Dim data As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\sllotdata"
-        Directory.CreateDirectory(Path.GetDirectoryName(data))
-        For Each f In Directory.GetFileSystemEntries(Path.GetDirectoryName(data), Path.GetFileName(data) & "*")
-            If File.Exists(f) Then File.Delete(f) Else Directory.Delete(f, True)
-        Next
+        UseDataFolder(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments))
+        Dim data As String = SllotDataFolder
+        Init_DelFileFolder()
         StartAnswering()
         Dim menuText As String = Nothing
         Dialogs.OnShown("Sltmenu") = Sub(menu)

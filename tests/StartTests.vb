@@ -3,17 +3,10 @@ Public Class StartTests
     ' loads the menu (KanriRead, KanRead1/7/G/K, GamenHWChek) with no setup dialog.
     <Fact>
     Sub LaterStartLoadsTheMenuFromTheData()
-        SllotDataFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\sllotdata"
-        SllotSagyouFolder = SllotDataFolder & "\sagyou"
-        GamItemSet()
+        UseDataFolder(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments))
         Init_DelFileFolder()
-        MkDir(SllotDataFolder) : MkDir(SllotSagyouFolder)
-        Using setup As New DevForm
-            setup.ShowDialog()
-        End Using
-        StartAnswering()
-        KanriRead()
-        KanriInit()
+        MakeDefaultDataSet()
+        Register()
         StartAnswering()
         Dim menuTitle As String = Nothing
         Dialogs.OnShown("Sltmenu") = Sub(menu)
@@ -66,16 +59,9 @@ Public Class StartTests
     <Fact>
     Sub ExitEndsTheProgram()
         Dim home As String = Path.Combine(UseTempDataFolder(), "home")
-        SllotDataFolder = home & "\sllotdata"
-        SllotSagyouFolder = SllotDataFolder & "\sagyou"
-        GamItemSet()
-        MkDir(SllotDataFolder) : MkDir(SllotSagyouFolder)
-        Using setup As New DevForm
-            setup.ShowDialog()
-        End Using
-        StartAnswering()
-        KanriRead()
-        KanriInit()
+        UseDataFolder(home)
+        MakeDefaultDataSet()
+        Register()
         Dim menus As String() = Xdo("search --onlyvisible --name ""^SLLOT$""")
         Dim program = StartProgram(home)
         Try
