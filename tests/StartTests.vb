@@ -55,6 +55,32 @@ Public Class StartTests
         End Try
     End Sub
 
+    ' Wipe at start: Ctrl held at start, "initialize data?" Yes wipes the data set, then the first-start setup runs
+    ' again. Mono's X11 keyboard learns keys from its own windows only, so the test holds Ctrl in its key table.
+    <Fact>
+    Sub CtrlAtStartWipesAndSetsUpAgain()
+        UseDataFolder(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments))
+        Init_DelFileFolder()
+        MakeDefaultDataSet()
+        File.WriteAllText(SllotDataFolder & "\left.dat", "")
+        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic
+        Dim driver = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetField("driver", flags).GetValue(Nothing)
+        Dim keyboard = driver.GetType().GetField("Keyboard", flags).GetValue(driver)
+        Dim keys() As Byte = keyboard.GetType().GetField("key_state_table", flags).GetValue(keyboard)
+        StartAnswering()
+        Dialogs.OnShown("Sltmenu") = Sub(menu) menu.Close()
+        keys(Windows.Forms.Keys.ControlKey) = &H80
+        Try
+            A_start.Main()
+        Finally
+            keys(Windows.Forms.Keys.ControlKey) = 0
+        End Try
+        Assert.Equal(If(CltureFlg, {"Confirmation", "Confirmation"}, {"確認", "初回起動の確認"}), Titles.Take(2))
+        Assert.False(File.Exists(SllotDataFolder & "\left.dat"))
+        IDRead()
+        Assert.Equal("SampleID", UserID)
+    End Sub
+
     ' Exit (MN004): Game > Exit ends the program.
     <Fact>
     Sub ExitEndsTheProgram()
