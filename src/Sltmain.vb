@@ -1583,7 +1583,6 @@ IMG_ERROR:
     Private Sub DRM_RCHSTP7()
         Dim LpCntPNB As Integer
         Dim SDF1 As Long
-        Dim preSD2 As Integer
         Dim lngJunk21, lngJunk23 As Long
         Dim FWstop As Boolean
 
@@ -1716,7 +1715,6 @@ IMG_ERROR:
     Private Sub DRM_RCHSTP8()
         Dim LpCntPNB As Integer
         Dim SDF1 As Long
-        Dim preSD2 As Integer
         Dim lngJunk21, lngJunk23 As Long
 
         Dim FLGset, TOPset As Boolean

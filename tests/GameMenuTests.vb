@@ -54,6 +54,40 @@ Public Class GameMenuTests
         Assert.Equal(0F, KAK_P1(0))
     End Sub
 
+    ' Reach patterns 15 and 16 park the drums off the drawn prize and restore it (PreSD1..3) before the stop: a
+    ' win stopped by either ends with all three drums on the prize and is logged as that prize.
+    <Fact>
+    Sub SpecialReachWinsStopOnThePrize()
+        ReadyToPlay()
+        RndSetInit()
+        For i = 0 To 7
+            HONSUU(i) = 0 : KAK_P1(i) = 0
+        Next
+        HONSUU(3) = 2 : ZENSUU = 2 : KAK_OUT1 = 0 : 残本数 = 2
+        RndSetWrite()
+        UsrRndInit()
+        UsrRndWrite()
+        特殊リーチ = 100
+        KanSet1()
+        Dim game = Screens.Sltmain
+        ShowAndDo(game, Sub()
+                            SpKakuRL(0) = -1 : SpKakuRL(1) = 0 : SpKakuRL(2) = 0 : SpKakuRL(3) = 0
+                            For Each last In {101, 0} ' SpKakuRL(4) 101 gives pattern 15, 0 gives 16
+                                SpKakuRL(4) = last
+                                game.AllControl_MouseDown(game.Drmg0, Mouse(MouseButtons.Left))
+                            Next
+                            game.Close()
+                        End Sub)
+        Dim fno As Integer = FreeFile()
+        FileOpen(fno, LogFlname, OpenMode.Random, , , Len(New RTDATA))
+        For Each draw In {(1, "15"), (2, "16")}
+            Dim record As New RTDATA
+            FileGet(fno, record, draw.Item1)
+            Assert.Equal({"4", "4", "4", "4", draw.Item2}, {record.DR2, record.DR3, record.DR4, record.DR5, record.DR8}.Select(Function(f) Trim(f)))
+        Next
+        FileClose(fno)
+    End Sub
+
     ' The trial limit: past 35 trial notices the next start resets the settings (first registration again) and
     ' closes the game without a draw.
     <Fact>
