@@ -436,6 +436,9 @@ ERLHYO:
         AtaGam(6) = SllotDataFolder & "\w7.png"
         ' CltureFlg selects the English image files. The background below is chosen the same way.
         If CltureFlg Then
+            For I As Short = 0 To 6
+                AtaGam(I) = SllotDataFolder & "\w" & (I + 1) & "_en.png"
+            Next I
             AtaGam(8) = SllotDataFolder & "\failcl_en.png"
             AtaGam(9) = SllotDataFolder & "\failsl_en.png"
         Else

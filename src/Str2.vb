@@ -454,10 +454,11 @@ ErrRtn:
         SaiKak = Rnd()
         totKak = 0
 
-        ' Cumulative pick over KAK_P2. With KAK_P2 = 0.1, 0.2 and SaiKak = 0.25, symbol 2 is
-        ' chosen because 0.25 < 0.3. If SaiKak reaches the total, no symbol wins.
+        ' Cumulative pick over KAK_P1, or over KAK_P2 when Kk is 1, as the game picks. With 0.1, 0.2
+        ' and SaiKak = 0.25, symbol 2 is chosen because 0.25 < 0.3. If SaiKak reaches the total, no
+        ' symbol wins.
         For n = 0 To (A_main.Drm_suu - 1)
-            totKak = totKak + A_main.KAK_P2(n)
+            totKak = totKak + If(Kk = 1, A_main.KAK_P2(n), A_main.KAK_P1(n))
             If SaiKak < totKak Then
                 SD1 = n + 1
                 SD2 = n + 1

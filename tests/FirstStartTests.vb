@@ -35,4 +35,16 @@ Public Class FirstStartTests
         IDRead()
         Assert.Equal("SampleID", UserID)
     End Sub
+
+    ' Under the English culture the first start writes the English images, and the first registration's
+    ' defaults (KanInit) name them: every winning image is a file that exists.
+    <Fact>
+    Sub EnglishDefaultsNameTheEnglishImages()
+        CltureFlg = True
+        RegisteredDataSet()
+        KanRead5()
+        For i = 0 To 6
+            Assert.True(File.Exists(AtaGam(i)), AtaGam(i))
+        Next
+    End Sub
 End Class

@@ -45,7 +45,8 @@ Public Class ToolsTests
     End Sub
 
     ' Simulation (Str2): runs the whole lottery on the data, exports the list as text, and Clear resets the stock.
-    ' Every prize comes out exactly as often as it is set, whatever the order of the draws.
+    ' Every prize comes out exactly as often as it is set, whatever the order of the draws; a run after Clear
+    ' draws from the game's odds again, so hits come among the first 62 draws (all 62 misses: about 1 in 10^28).
     <Fact>
     Sub SimulationDrawsTheWholeStock()
         Dim root As String = NewDataSet()
@@ -54,6 +55,7 @@ Public Class ToolsTests
         FileToPick = text
         Dim lines As New List(Of String)
         Dim stockAfterClear As Long
+        Dim rerun As New List(Of String)
         Dim screen = Screens.Str2
         ShowAndDo(screen, Sub()
                               screen.CmdGO.PerformClick()
@@ -62,6 +64,8 @@ Public Class ToolsTests
                               screen.CmdClr.PerformClick()
                               RndSetRead()
                               stockAfterClear = 残本数
+                              screen.CmdGO.PerformClick()
+                              rerun.AddRange(screen.List1.Items.Cast(Of String).Take(62))
                               screen.Close()
                           End Sub)
         Assert.Equal(100, lines.Count)
@@ -71,5 +75,6 @@ Public Class ToolsTests
         Next
         Assert.Equal(100, File.ReadAllLines(text).Length)
         Assert.Equal(100, stockAfterClear)
+        Assert.Contains(rerun, Function(l) l.TrimEnd().EndsWith("*"))
     End Sub
 End Class
