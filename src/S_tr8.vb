@@ -16,7 +16,7 @@ Public Class S_tr8
         If iRct <> vbYes Then
             Exit Sub
         End If
-        Call Updata()
+        If Not Updata() Then Exit Sub
         ' KanSetJ runs after Updata so it sees the values just set.
         Call A_kankyou.KanSetJ()
         If A_start.CltureFlg = True Then
@@ -37,7 +37,7 @@ ERR_SYORI:
     '#########################################################
     '　　データ更新
     '########################################################
-    Private Sub Updata()
+    Private Function Updata() As Boolean
         If OPA1.Checked = True Then
             A_main.RmtFlg = True
         Else
@@ -45,15 +45,16 @@ ERR_SYORI:
         End If
         '全透過以外の競馬場でリモートは非透過となる
         If A_main.RmtFlg = True Then
-            ' Remote mode is accepted only when GamTrsLv is 2. Exiting here skips every field
-            ' below, so they keep the values they had before the click.
+            ' Remote mode is accepted only when GamTrsLv is 2. Otherwise the registration is
+            ' cancelled: RmtFlg is read back as saved and nothing is written.
             If A_main.GamTrsLv <> 2 Then
                 If A_start.CltureFlg = True Then
                     Dim iRct As Long = MsgBox("Only total transparency can be set remotely." & vbCrLf & "Cancel registration.", MsgBoxStyle.Information, "limitation")
                 Else
                     Dim iRct As Long = MsgBox("リモートでは全透過のみ設定できます。" & vbCrLf & "登録をキャンセルします。", MsgBoxStyle.Information, "制限")
                 End If
-                Exit Sub
+                Call A_kankyou.KanReadJ()
+                Exit Function
             End If
         End If
         'デモ版はリモート設定できない
@@ -88,7 +89,8 @@ ERR_SYORI:
         A_main.RmtHyoTime = NUN1.Value
         A_main.Rmtlotaddress = TXT1.Text
         A_main.RmtEventName = TXT2.Text
-    End Sub
+        Return True
+    End Function
     '#########################################################
     '　　フォント設定
     '########################################################

@@ -7,7 +7,6 @@ Public Class SltBfrmCK
 
         Try
             Call A_kankyou.KanReadG()
-            Call A_kankyou.KanReadK()
 
             Call BkgamChg()
 

@@ -54,7 +54,8 @@ Public Class Setting2Tests
         Assert.Equal(CkPath(30), BackGamFNM)
     End Sub
 
-    ' The extended background (S_spc_gam, preview in SltBfrmCK): an image per game state is saved to kankyouk.dat.
+    ' The extended background (S_spc_gam, preview in SltBfrmCK): an image per game state is saved to kankyouk.dat;
+    ' the preview of a slot just picked keeps the pick.
     <Fact>
     Sub ExtendedBackgroundsAreSaved()
         NewDataSet()
@@ -63,8 +64,8 @@ Public Class Setting2Tests
         CloseOnSight.Add("SltBfrmCK")
         Dim screen = Screens.S_spc_gam
         ShowAndDo(screen, Sub()
-                              Raise(screen.PIC0, "MouseClick", Mouse(MouseButtons.Middle))
                               Raise(screen.PIC1, "MouseClick", Mouse(MouseButtons.Left))
+                              Raise(screen.PIC1, "MouseClick", Mouse(MouseButtons.Middle))
                               screen.CmdUpd.PerformClick()
                           End Sub)
         Assert.Contains("SltBfrmCK", Titles)
@@ -147,5 +148,27 @@ Public Class Setting2Tests
         Assert.False(RmtFlg)
         Assert.Equal("Party", RmtEventName)
         Assert.Contains(If(CltureFlg, "Restriction", "制限"), Titles)
+    End Sub
+
+    ' Remote ON with a transparency other than total (GamTrsLv 2) cancels the registration: nothing is saved and
+    ' RmtFlg stays as saved.
+    <Fact>
+    Sub RemoteWithoutTotalTransparencyIsCancelled()
+        NewDataSet()
+        StartAnswering()
+        UserID = "SampleID"
+        KanRead7()
+        GamTrsLv = 0
+        Dim saved As Byte() = File.ReadAllBytes(SllotDataFolder & "\kankyouj.dat")
+        Dim screen = Screens.S_tr8
+        ShowAndDo(screen, Sub()
+                              screen.OPA1.Checked = True
+                              screen.TXT2.Text = "Party"
+                              screen.CmdUpd.PerformClick()
+                              screen.Close()
+                          End Sub)
+        Assert.False(RmtFlg)
+        Assert.Equal(saved, File.ReadAllBytes(SllotDataFolder & "\kankyouj.dat"))
+        Assert.Contains(If(CltureFlg, "limitation", "制限"), Titles)
     End Sub
 End Class
