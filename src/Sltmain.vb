@@ -116,7 +116,9 @@ Public Class Sltmain
         If A_main.マウス使用 = False Then qw = ShowCursor(-1)
         '最初に開いている全てのフォームを閉じる
         If Application.OpenForms.OfType(Of SltBfrm)().Any() Then
-            SltBfrm.Close()
+            ' Mono ignores Close on a form while another form's dialog runs; Dispose closes it there
+            ' as on Windows.
+            SltBfrm.Dispose()
         End If
         Kot = RmtDataStb(UserID, 0)
         'マウス座標制限解除
@@ -411,6 +413,8 @@ Public Class Sltmain
         Call GamenHWChek()
         Me.Height = GAM_H2
         Me.Width = GAM_W2
+        ' Mono centres a dialog after Load, over the position set here; the framework before it.
+        Me.StartPosition = FormStartPosition.Manual
         If FormSizeA = False Then
             Me.Left = FormPlaceX
             Me.Top = FormPlaceY

@@ -54,6 +54,18 @@ Public Class GameMenuTests
         Assert.Equal(0F, KAK_P1(0))
     End Sub
 
+    ' Play with the extended background (MN001 shows SltBfrm, then Sltmain as a dialog): the game's FormClosed
+    ' closes the background with it.
+    <Fact>
+    Sub LeavingTheGameClosesTheExtendedBackground()
+        RegisteredDataSet()
+        StartAnswering()
+        Screens.SltBfrm.Show()
+        Dim game = Screens.Sltmain
+        ShowAndDo(game, Sub() game.Close())
+        Assert.False(Application.OpenForms.OfType(Of SltBfrm)().Any())
+    End Sub
+
     ' Reach patterns 15 and 16 park the drums off the drawn prize and restore it (PreSD1..3) before the stop: a
     ' win stopped by either ends with all three drums on the prize and is logged as that prize.
     <Fact>
