@@ -321,4 +321,16 @@ L0:
             Return False
         End If
     End Function
+
+    ''' <summary>
+    ''' Opens a URL in the browser. Where the OS is not Windows the URL goes to the desktop's opener,
+    ''' xdg-open, since Mono's shell-execute of a URL does not reach it.
+    ''' </summary>
+    Public Sub UrlOpen(ByVal url As String)
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then
+            Process.Start("xdg-open", url)
+        Else
+            Process.Start(url)
+        End If
+    End Sub
 End Module

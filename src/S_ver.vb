@@ -46,7 +46,7 @@ Public Class S_ver
     End Sub
 
     Private Sub LB5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LB5.Click
-        System.Diagnostics.Process.Start("https://www.valrenex.net")
+        UrlOpen("https://www.valrenex.net")
     End Sub
 
     Private Sub LB6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LB6.Click

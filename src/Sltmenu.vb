@@ -283,11 +283,11 @@ Public Class Sltmenu
             MN2 = "https://dbot.valrenex.example/doc/sllotc2.pdf"
         End If
 
-        ' Only a failure of Process.Start reaches L1. It shows the help-not-found message, and
+        ' Only a failure of UrlOpen reaches L1. It shows the help-not-found message, and
         ' Resume L0 then leaves the sub.
         On Error GoTo L1
         Dim PDFNAME As String = MN2
-        Call Process.Start(MN2)
+        Call UrlOpen(MN2)
 
 
 L0:
@@ -446,11 +446,11 @@ L1:
         TM1.Enabled = False
         TopMost = False
         If CltureFlg Then
-            Process.Start("https://www.valrenex.example/privacy-policy-en")
+            UrlOpen("https://www.valrenex.example/privacy-policy-en")
         Else
 
 
-            Process.Start("https://www.valrenex.example/privacy-policy")
+            UrlOpen("https://www.valrenex.example/privacy-policy")
 
         End If
 
@@ -461,11 +461,11 @@ L1:
         TopMost = False
 
         If CltureFlg Then
-            Process.Start("https://valrenex.example/upd_sllot_en/")
+            UrlOpen("https://valrenex.example/upd_sllot_en/")
         Else
 
 
-            Process.Start("https://valrenex.example/upd_sllot/")
+            UrlOpen("https://valrenex.example/upd_sllot/")
 
         End If
     End Sub
