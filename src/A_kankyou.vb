@@ -437,7 +437,7 @@ ERLHYO:
         ' CltureFlg selects the English image files. The background below is chosen the same way.
         If CltureFlg Then
             For I As Short = 0 To 6
-                AtaGam(I) = SllotDataFolder & "\w" & (I + 1) & "_en.png"
+                AtaGam(I) = CkPath(15 + I)
             Next I
             AtaGam(8) = SllotDataFolder & "\failcl_en.png"
             AtaGam(9) = SllotDataFolder & "\failsl_en.png"
