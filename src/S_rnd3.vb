@@ -277,9 +277,9 @@ L0:
         With od1
             .InitialDirectory = A_main.PFNM(Gindex)
             If A_start.CltureFlg Then
-                .Filter = "Image File(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
+                .Filter = "Image File(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG;*.bmp;*.gif;*.jpg;*.png"
             Else
-                .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
+                .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG;*.bmp;*.gif;*.jpg;*.png"
             End If
             .FilterIndex = 1
             .RestoreDirectory = True            ' ダイアログの前のカレントディレクトリを復元するかどうか

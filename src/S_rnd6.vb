@@ -52,7 +52,7 @@ Public Class S_rnd6
 
         S_IK = 0
         For i = 0 To 5
-            Txtx(i).BackColor = System.Drawing.ColorTranslator.FromWin32(&H80000005)
+            Txtx(i).BackColor = System.Drawing.SystemColors.Window
         Next i
         Txtx(0).BackColor = System.Drawing.ColorTranslator.FromWin32(&HC0FFC0)
 
@@ -134,7 +134,7 @@ er:
     Private Sub Cmdx_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim Index As Integer = CtrlArr.GetIndex(sender, Cmdx)
         For i As Integer = 0 To 5
-            Txtx(i).BackColor = System.Drawing.ColorTranslator.FromWin32(&H80000005)
+            Txtx(i).BackColor = System.Drawing.SystemColors.Window
         Next i
         Txtx(Index).BackColor = System.Drawing.ColorTranslator.FromWin32(&HC0FFC0)
         S_IK = Index
@@ -164,7 +164,7 @@ er:
         Txtx(Index).SelectAll()
         PreTxt = Txtx(Index).Text
         For i As Short = 0 To 5
-            Txtx(i).BackColor = System.Drawing.ColorTranslator.FromWin32(&H80000005)
+            Txtx(i).BackColor = System.Drawing.SystemColors.Window
         Next i
         Txtx(Index).BackColor = System.Drawing.ColorTranslator.FromWin32(&HC0FFC0)
         S_IK = Index
@@ -192,7 +192,7 @@ er:
         ' Leaving a box writes SND_DATA at once, before Save is pressed.
         SND_DATA(Index) = Txtx(Index).Text
         For i As Short = 0 To 5
-            Txtx(i).BackColor = System.Drawing.ColorTranslator.FromWin32(&H80000005)
+            Txtx(i).BackColor = System.Drawing.SystemColors.Window
         Next i
         Txtx(Index).BackColor = System.Drawing.ColorTranslator.FromWin32(&HC0FFC0)
         S_IK = Index

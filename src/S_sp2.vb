@@ -212,11 +212,9 @@ L0:
 
                 PIC99.Image = New Bitmap(Image.FromFile(AtaGam(Gindex)))
 
-                ' PIC99 auto-sizes to the image and has a 1-pixel single border on each side, so
-                ' subtracting 2 gives the image's pixel size. For example, a box of 802×602 means
-                ' an 800×600 image.
-                W = PIC99.Width - 2
-                Hh = PIC99.Height - 2
+                ' PIC99 holds the image only to read its pixel size, e.g. 800×600.
+                W = PIC99.Image.Width
+                Hh = PIC99.Image.Height
 
                 LB13.Text = CStr(W) & "×" & CStr(Hh)
 
@@ -231,8 +229,8 @@ L0:
 
                 PIC99.Image = New Bitmap(Image.FromFile(AtaGam(Gindex)))
 
-                W = PIC99.Width - 2
-                Hh = PIC99.Height - 2
+                W = PIC99.Image.Width
+                Hh = PIC99.Image.Height
 
                 LB13.Text = CStr(W) & "×" & CStr(Hh)
 
@@ -253,9 +251,9 @@ L0:
             .InitialDirectory = AtaGam(Gindex)
 
             If CltureFlg Then
-                .Filter = "Image file(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
+                .Filter = "Image file(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG;*.bmp;*.gif;*.jpg;*.png"
             Else
-                .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
+                .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG;*.bmp;*.gif;*.jpg;*.png"
             End If
 
             .FilterIndex = 1

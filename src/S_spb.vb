@@ -457,6 +457,10 @@ EER1:
         Me.Close()
     End Sub
 
+    Private Sub PIC1_MouseEnter(sender As Object, e As EventArgs) Handles PIC1.MouseEnter
+        ' The wheel goes to the focused control, and a click does not focus a PictureBox.
+        PIC1.Focus()
+    End Sub
     Private Sub PIC1_MouseWheel(sender As Object, e As MouseEventArgs) Handles PIC1.MouseWheel
         '通常実行フロー
         Application.DoEvents()

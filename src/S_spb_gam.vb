@@ -63,10 +63,9 @@ Public Class S_spb_gam
         If System.IO.File.Exists(BackGamFNM) Then
             PICX.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
             PIC99.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
-            ' PIC99 auto-sizes to the image and has a one-pixel border on each side, so
-            ' subtracting 2 gives the image's pixel size.
-            IX = PIC99.Width - 2
-            IY = PIC99.Height - 2
+            ' PIC99 holds the image only to read its pixel size.
+            IX = PIC99.Image.Width
+            IY = PIC99.Image.Height
 
             ' Matches the preview to the screen's aspect ratio, e.g. 640 × 1080 / 1920 = 360 for a
             ' 1920×1080 screen. A zero GAM_W raises an error, which goes to L0.
@@ -162,9 +161,9 @@ L0:
             Else
             End If
             If CltureFlg = True Then
-                .Filter = "Image file(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
+                .Filter = "Image file(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG;*.bmp;*.gif;*.jpg;*.png"
             Else
-                .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
+                .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG;*.bmp;*.gif;*.jpg;*.png"
             End If
             .FilterIndex = 1
             .RestoreDirectory = True
@@ -206,8 +205,8 @@ L0:
                 LB12.Text = "File size : " & Format(FileLen(BackGamFNM), "#,###") & " Byte"
 
                 PIC99.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
-                IX = PIC99.Width - 2
-                IY = PIC99.Height - 2
+                IX = PIC99.Image.Width
+                IY = PIC99.Image.Height
 
                 LB13.Text = IX & "×" & IY
                 ' Scale is image size over screen size, e.g. 1280 / 1920 = 0.667.
@@ -217,8 +216,8 @@ L0:
                 LB12.Text = "ファイルサイズ : " & Format(FileLen(BackGamFNM), "#,###") & " Byte"
 
                 PIC99.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
-                IX = PIC99.Width - 2
-                IY = PIC99.Height - 2
+                IX = PIC99.Image.Width
+                IY = PIC99.Image.Height
 
                 LB13.Text = IX & "×" & IY
                 LB14.Text = Format(IX / GAM_W, "0.000") & "×" & Format(IY / GAM_H, "0.000") & " (倍)"

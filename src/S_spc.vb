@@ -197,6 +197,10 @@ Public Class S_spc
     Private Sub CmdEnd_Click(sender As Object, e As EventArgs) Handles CmdEnd.Click
         Me.Close()
     End Sub
+    Private Sub PIC_MouseEnter(sender As Object, e As EventArgs) Handles PIC1.MouseEnter, PIC2.MouseEnter
+        ' The wheel goes to the focused control, and a click does not focus a PictureBox.
+        sender.Focus()
+    End Sub
     Private Sub PIC1_MouseWheel(sender As Object, e As MouseEventArgs) Handles PIC1.MouseWheel
         Dim GhDlm As Short
         Dim GhDlmH As Short

@@ -106,9 +106,9 @@ Public Class S_spc_gam
             Else
             End If
             If A_start.CltureFlg = True Then
-                .Filter = "Image file(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
+                .Filter = "Image file(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG;*.bmp;*.gif;*.jpg;*.png"
             Else
-                .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
+                .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG;*.bmp;*.gif;*.jpg;*.png"
             End If
 
 
@@ -157,19 +157,17 @@ Public Class S_spc_gam
                 ' "#,###" groups thousands, e.g. 1234567 becomes "1,234,567".
                 LB12.Text = "File size : " & Format(FileLen(A_main.BkSpGamFl(Gindex)), "#,###") & " Byte"
                 PIC99.Image = New Bitmap(System.Drawing.Bitmap.FromFile(A_main.BkSpGamFl(Gindex)))
-                ' PIC99 uses AutoSize with a single-pixel border on each side, so its size is the
-                ' image size plus 2. For example, an 800x600 image gives 802x602, and the label
-                ' shows 800×600.
-                W = PIC99.Width - 2
-                H = PIC99.Height - 2
+                ' PIC99 holds the image only to read its pixel size, e.g. 800×600.
+                W = PIC99.Image.Width
+                H = PIC99.Image.Height
                 LB13.Text = W & "×" & H
 
             Else
                 LB11.Text = "ファイル名 : " & A_main.BkSpGamFl(Gindex)
                 LB12.Text = "ファイルサイズ : " & Format(FileLen(A_main.BkSpGamFl(Gindex)), "#,###") & " Byte"
                 PIC99.Image = New Bitmap(System.Drawing.Bitmap.FromFile(A_main.BkSpGamFl(Gindex)))
-                W = PIC99.Width - 2
-                H = PIC99.Height - 2
+                W = PIC99.Image.Width
+                H = PIC99.Image.Height
                 LB13.Text = W & "×" & H
             End If
 
@@ -225,8 +223,8 @@ Public Class S_spc_gam
                 PicBk(L1).Image = New Bitmap(System.Drawing.Bitmap.FromFile(A_main.BkSpGamFl(L1)))
 
                 PIC99.Image = New Bitmap(System.Drawing.Bitmap.FromFile(A_main.BkSpGamFl(L1)))
-                Dim W = PIC99.Width - 2
-                Dim H = PIC99.Height - 2
+                Dim W = PIC99.Image.Width
+                Dim H = PIC99.Image.Height
                 ' Same aspect scaling as in FileProHyo: 240 * 600 / 800 = 180.
                 PicBk(L1).Height = PicBk(L1).Width * H / W
                 BkSpUse(L1) = 1

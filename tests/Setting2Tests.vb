@@ -1,5 +1,6 @@
 Public Class Setting2Tests
-    ' Winning image (S_sp2): a click on a slot picks an image, a middle click previews it in Ut01, Save writes kankyou5.dat.
+    ' Winning image (S_sp2): a click on a slot picks an image and shows its size, a middle click previews it in Ut01,
+    ' Save writes kankyou5.dat.
     <Fact>
     Sub WinningImageIsSaved()
         NewDataSet()
@@ -7,12 +8,17 @@ Public Class Setting2Tests
         FileToPick = CkPath(29)
         CloseOnSight.Add("Ut01")
         Dim screen = Screens.S_sp2
+        Dim size As String = ""
         ShowAndDo(screen, Sub()
                               Raise(screen.PIC3, "MouseClick", Mouse(MouseButtons.Left))
+                              size = screen.LB13.Text
                               Raise(screen.PIC3, "MouseClick", Mouse(MouseButtons.Middle))
                               screen.CmdUpd.PerformClick()
                           End Sub)
         Assert.Contains("Ut01", Titles)
+        Using picked = Image.FromFile(CkPath(29))
+            Assert.Equal(picked.Width & "×" & picked.Height, size)
+        End Using
         AtaGam(3) = ""
         KanRead5()
         Assert.Equal(CkPath(29), AtaGam(3))
