@@ -1,5 +1,7 @@
 Module A_kankyou
 
+    Private KanInitRun As Boolean = False
+
 
     Public Sub KanRead1()
 
@@ -369,6 +371,8 @@ ERLHYO:
 
     Public Sub KanInit()
 
+        If KanInitRun Then Exit Sub
+        KanInitRun = True
         Dim Yn As Long
         ' The notice appears only when StartInitFlg is set; otherwise the reset is silent.
         If StartInitFlg Then
@@ -570,7 +574,7 @@ ERLHYO:
         TrsCd_B = 166
         拡張位置初期化 = True
         KanSetK()
-
+        KanInitRun = False
     End Sub
 
     Public Sub Cal_AutoDrm()
