@@ -720,7 +720,9 @@ FileWrEra:
             ' Color is a structure, so Nothing here yields an empty Color, not a null.
             Return Nothing
         End If
-        BMP = New System.Drawing.Bitmap(Image.FromFile(PFNM(0)))
+        Using IMG As Image = Image.FromFile(PFNM(0))
+            BMP = New System.Drawing.Bitmap(IMG)
+        End Using
         GetDrmTrs = BMP.GetPixel(0, 0)
         BMP.Dispose()
     End Function
@@ -739,7 +741,9 @@ FileWrEra:
             ' Color is a structure, so Nothing here yields an empty Color, not a null.
             Return Nothing
         End If
-        BMP = New System.Drawing.Bitmap(Image.FromFile(BackGamFNM))
+        Using IMG As Image = Image.FromFile(BackGamFNM)
+            BMP = New System.Drawing.Bitmap(IMG)
+        End Using
         GetFrmTrs = BMP.GetPixel(0, 0)
         BMP.Dispose()
     End Function
