@@ -784,7 +784,9 @@ ER_RTN:
             Exit Function
         End If
         Dim GAZO As Bitmap
-        GAZO = New Bitmap(Image.FromFile(PFNM(0)))
+        Using SRC As Image = Image.FromFile(PFNM(0))
+            GAZO = New Bitmap(SRC)
+        End Using
         GetDrmTrs = GAZO.GetPixel(0, 0)
         GAZO.Dispose()
     End Function
@@ -803,7 +805,9 @@ ER_RTN:
             Exit Function
         End If
         Dim GAZO As Bitmap
-        GAZO = New Bitmap(Image.FromFile(D1))
+        Using SRC As Image = Image.FromFile(D1)
+            GAZO = New Bitmap(SRC)
+        End Using
         ' Samples the pixel at (1,1). GetPixel throws for an image only one pixel wide or high.
         GetFrmTrs = GAZO.GetPixel(1, 1)
         GAZO.Dispose()
