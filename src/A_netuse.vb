@@ -453,6 +453,7 @@ ERR_EXIT:
         StartB = netDs.Tables(0).Rows(0).Item("startbairitu")
         RmtHyoflg = netDs.Tables(0).Rows(0).Item("lothyo")
         AtaHyoB = netDs.Tables(0).Rows(0).Item("atahyo")
+        RmtTxtCheck = True
         netCon.Close()
         netCon.Dispose()
 
