@@ -33,7 +33,7 @@ Module A_start
 
         ' Checked before the folder test below, so a wipe confirmed here leads straight into the
         ' first-run setup prompt in the same launch.
-        If (Control.ModifierKeys And Keys.Control) = Keys.Control Then
+        If (Control.ModifierKeys And Keys.Control) = Keys.Control AndAlso Not PrevInstance() Then
             If CltureFlg = True Then
                 Answer = CShort(MsgBox("Do you want to initialize data?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Confirmation"))
             Else
@@ -266,7 +266,6 @@ L0:
 
 L0:
         If CltureFlg = True Then
-            MsgBox("Unable to create management data!")
             Answer = CShort(MsgBox("Unable to create management data!", MsgBoxStyle.OkOnly, "File error"))
         Else
             Answer = CShort(MsgBox("管理データが作成できません！", MsgBoxStyle.OkOnly, "ファイルエラー"))
