@@ -7,7 +7,7 @@ Module A_uty
     Public WinDrvSpc As Decimal
     Public DemID As String
     Public IDST As String
-    Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Declare Function timeGetTime Lib "winmm.dll" () As UInteger
     Public nStart, nEnd As Long
     Public FcEnd As Boolean
     ''' <summary>

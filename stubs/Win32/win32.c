@@ -1,6 +1,6 @@
 /* Stand-in for the Windows DLL entry points that SLLOT7 declares on its jobs' paths, for Mono on Linux:
    user32 GetSystemMetrics (screen width 0 and height 1, from the X display) and ShowCursor (the cursor
-   display counter), winmm timeGetTime (milliseconds; VB's Long is 64 bits). SLLOT7.exe.config maps
+   display counter), winmm timeGetTime (milliseconds, a 32-bit count as in Windows). SLLOT7.exe.config maps
    the DLL names to this library with dllmap. */
 #include <stdint.h>
 #include <time.h>
@@ -27,9 +27,9 @@ int ShowCursor(int show)
     return show ? ++cursor_counter : --cursor_counter;
 }
 
-int64_t timeGetTime(void)
+uint32_t timeGetTime(void)
 {
     struct timespec now;
     clock_gettime(CLOCK_MONOTONIC, &now);
-    return (int64_t)now.tv_sec * 1000 + now.tv_nsec / 1000000;
+    return (uint32_t)((uint64_t)now.tv_sec * 1000 + now.tv_nsec / 1000000);
 }
