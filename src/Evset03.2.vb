@@ -119,7 +119,7 @@ Error_n:
                  OpenShare.Default, -1)
         FileClose(y)
 
-        IO.File.Delete(y)
+        IO.File.Delete(LogFlname)
         Exit Sub
 Error_gyo:
         FileClose(y)
