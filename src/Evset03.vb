@@ -80,7 +80,6 @@ PGER:
         ' Output mode truncates the log file to empty.
         FileOpen(fn, A_main.LogFlname, OpenMode.Output)
         FileClose(fn)
-        IO.File.Delete(fn)
         Exit Sub
 PGER:
         FileClose(fn)

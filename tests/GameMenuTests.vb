@@ -148,6 +148,8 @@ Public Class GameMenuTests
         ATASUU(2) = 2 : KAK_OUT2 = 5 : 残本数 = 93 : KAK_P1(2) = 0.03
         RndSetWrite()
         File.WriteAllText(LogFlname, "old records")
+        Dim bystander As String = CStr(FreeFile()) ' a file in the working folder named like the log's file number
+        File.WriteAllText(bystander, "kept")
         StartAnswering()
         Dim newGame = Screens.Evset03
         ShowAndDo(newGame, Sub()
@@ -160,5 +162,7 @@ Public Class GameMenuTests
         Assert.Equal(100, 残本数)
         Assert.Equal(0.05F, KAK_P1(2))
         Assert.Equal(0, FileLen(LogFlname))
+        Assert.True(File.Exists(bystander))
+        File.Delete(bystander)
     End Sub
 End Class
