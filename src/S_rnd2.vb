@@ -260,7 +260,7 @@ Public Class S_rnd2
         On Error GoTo Error_Renamed
 
         If A_start.CltureFlg Then
-            ret = MsgBox("Do you want to save your settings?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Confirmation")
+            ret = MsgBox("Do you want to save your settings?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirmation")
         Else
             ret = MsgBox("設定を登録しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
         End If
