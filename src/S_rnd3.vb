@@ -157,7 +157,9 @@ Public Class S_rnd3
             End If
 
             If Gexists(j) Then
-                PicBk(j).Image = New Bitmap(Image.FromFile(A_main.PFNM(j)))
+                Dim SrcImg As Image = Image.FromFile(A_main.PFNM(j))
+                PicBk(j).Image = New Bitmap(SrcImg)
+                SrcImg.Dispose()
             Else
                 PicBk(j).Image = Nothing
             End If
@@ -275,7 +277,9 @@ L0:
         Dim od1 As OpenFileDialog
         od1 = New OpenFileDialog
         With od1
-            .InitialDirectory = A_main.PFNM(Gindex)
+            If File.Exists(A_main.PFNM(Gindex)) Then
+                .InitialDirectory = Path.GetDirectoryName(A_main.PFNM(Gindex))
+            End If
             If A_start.CltureFlg Then
                 .Filter = "Image File(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG;*.bmp;*.gif;*.jpg;*.png"
             Else
@@ -287,7 +291,9 @@ L0:
             ' PFNM changes only on OK. Cancel keeps the previous file.
             If od1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 A_main.PFNM(Gindex) = od1.FileName
-                PicBk(Gindex).Image = New Bitmap(Image.FromFile(A_main.PFNM(Gindex)))
+                Using SrcImg As Image = Image.FromFile(A_main.PFNM(Gindex))
+                    PicBk(Gindex).Image = New Bitmap(SrcImg)
+                End Using
             End If
         End With
 
@@ -308,7 +314,9 @@ L0:
         HUnm = Microsoft.VisualBasic.Right(Fnam5, 3)
         ImgTyp = HUnm.ToUpper
 
-        DrawSource = New Bitmap(Image.FromFile(Fnam5))
+        Using SrcImg As Image = Image.FromFile(Fnam5)
+            DrawSource = New Bitmap(SrcImg)
+        End Using
         Picgra = Graphics.FromImage(DrawSource)
 
         Tsm(0) = New Imaging.ColorMap()
@@ -320,6 +328,8 @@ L0:
 
         Picgra.DrawImage(DrawSource, New Rectangle(New Point(0, 0), DrawSource.Size), 0, 0, DrawSource.Width, _
                       DrawSource.Height, GraphicsUnit.Pixel, IA)
+        Picgra.Dispose()
+        IA.Dispose()
 
         ' The extension is the last three characters of the name. "a.png" gives PNG, but "a.jpeg"
         ' gives PEG. Every type except PNG and GIF returns a fresh unmodified copy, so the black
@@ -327,7 +337,10 @@ L0:
         If ImgTyp = "PNG" Or ImgTyp = "GIF" Then
             Return DrawSource
         Else
-            BitMap1 = New Bitmap(Image.FromFile(Fnam5))
+            DrawSource.Dispose()
+            Using SrcImg2 As Image = Image.FromFile(Fnam5)
+                BitMap1 = New Bitmap(SrcImg2)
+            End Using
             Return BitMap1
         End If
     End Function
@@ -369,6 +382,8 @@ L0:
             PaW1 = 1
         End If
         Dim MyPen As Pen = New Pen(PaC2, PaW1)
+        Dim bm3 As Bitmap = Nothing
+        Dim gr3 As Graphics = Nothing
 
         Try
 
@@ -392,8 +407,8 @@ L0:
             PICBOX.Height = (Conversion.Val(NUN1.Text) + 2) * A_main.DRM_H  ' (drum_suu + 1) * drmheight
             PICBOX.Width = A_main.DRM_H                    ' drmheight
 
-            Dim bm3 As Bitmap = New Bitmap(PICBOX.Width, PICBOX.Height)
-            Dim gr3 As Graphics = Graphics.FromImage(bm3)
+            bm3 = New Bitmap(PICBOX.Width, PICBOX.Height)
+            gr3 = Graphics.FromImage(bm3)
             DRW_POS_X = Int(A_main.DRM_W / 20) * 20
 
             ' DRMの大きさのセット
@@ -437,6 +452,8 @@ L0:
             '------------------------2018,5-28
 
         Catch PGM_Err As Exception
+            If gr3 IsNot Nothing Then gr3.Dispose()
+            If bm3 IsNot Nothing Then bm3.Dispose()
             If A_start.CltureFlg Then
                 res = MsgBox("An error occurred while creating the drum image." + vbCrLf + _
                              "Either the image is not set for the number of drums" + _
@@ -454,6 +471,8 @@ L0:
                 PUT_CANCEL = True
             End If
             Me.Close()
+        Finally
+            MyPen.Dispose()
         End Try
     End Sub
 
@@ -477,11 +496,11 @@ L0:
                 ' persists it.
                 A_main.Drm_suu = CShort(NUN1.Text)
                 A_main.KanriWrite()
-            End If
-            If A_start.CltureFlg Then
-                tmp = MsgBox("Saved.", MsgBoxStyle.Information, "Result")
-            Else
-                tmp = MsgBox("登録しました。", MsgBoxStyle.Information, "結果")
+                If A_start.CltureFlg Then
+                    tmp = MsgBox("Saved.", MsgBoxStyle.Information, "Result")
+                Else
+                    tmp = MsgBox("登録しました。", MsgBoxStyle.Information, "結果")
+                End If
             End If
             Me.Close()
         End If
