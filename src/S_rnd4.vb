@@ -100,8 +100,8 @@ Public Class S_rnd4
     End Sub
 
     ''' <summary>
-    ''' Copies the controls into the shared settings. Errors are shown here and not rethrown, so the
-    ''' caller goes on to save whatever was copied before the failure.
+    ''' Copies the controls into the shared settings. Errors are shown here and rethrown, so the
+    ''' caller stops before saving whatever was copied before the failure.
     ''' </summary>
     Private Sub up_data()
         Dim ua As Long
@@ -194,6 +194,7 @@ Public Class S_rnd4
 
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "LOAD ERR")
+            Throw
         End Try
     End Sub
 
@@ -392,7 +393,7 @@ Public Class S_rnd4
 
         Exit Sub
 
-' Reached by any runtime error outside up_data's own handler. Settings already written stay
+' Reached by any runtime error, including one rethrown by up_data. Settings already written stay
 ' written, and the form closes without the "Saved" message.
 L0:
         If A_start.CltureFlg = True Then
