@@ -141,7 +141,11 @@ er:
         Dim ofd As New OpenFileDialog()
         With ofd
             'ファイルダイアログを表示する時の最初のディレクトリ
-            .InitialDirectory = Txtx(Index).Text
+            If System.IO.File.Exists(Txtx(Index).Text) Then
+                .InitialDirectory = System.IO.Path.GetDirectoryName(Txtx(Index).Text)
+            Else
+                .InitialDirectory = Txtx(Index).Text
+            End If
             'メニューの「ファイルの種類」プルダウンを指定する
             .Filter = _
                    "wav files (*.wav)|*.wav"
@@ -242,7 +246,16 @@ er:
             TstR1 = True
             CmdTst.Text = "STOP"
             ' Plays the highlighted row's file without waiting for it to finish.
-            My.Computer.Audio.Play(Txtx(S_IK).Text, AudioPlayMode.Background)
+            Try
+                My.Computer.Audio.Play(Txtx(S_IK).Text, AudioPlayMode.Background)
+            Catch ex As Exception
+                TstR1 = False
+                If CltureFlg = True Then
+                    CmdTst.Text = "Test"
+                Else
+                    CmdTst.Text = "テスト"
+                End If
+            End Try
         Else
             TstR1 = False
             If CltureFlg = True Then
