@@ -86,7 +86,7 @@ Public Class S_sp2
 
         For index = 0 To 9
             If AtaUse(index) = 1 Then
-                PicBk(index).Image = New Bitmap(Image.FromFile(AtaGam(index)))
+                SetPic(PicBk(index), AtaGam(index))
             End If
         Next
         For index = 0 To 9
@@ -122,6 +122,14 @@ Err_:
         End If
         Me.Close()
     End Sub
+    Private Sub SetPic(ByVal pb As PictureBox, ByVal path As String)
+        Dim old As Image = pb.Image
+        Using img As Image = Image.FromFile(path)
+            pb.Image = New Bitmap(img)
+        End Using
+        If old IsNot Nothing Then old.Dispose()
+    End Sub
+
     Private Sub PicBk_MouseClick(sender As Object, e As MouseEventArgs)
 
         Dim index As Integer
@@ -178,7 +186,7 @@ Err_:
             If CltureFlg Then
                 Me.LB11.Text = "File name : " & AtaGam(Gindex)
                 Me.LB12.Text = "File size : " & Format(FileLen(AtaGam(Gindex)), "#,###") & " Byte"
-                PIC99.Image = New Bitmap(Image.FromFile(AtaGam(Gindex)))
+                SetPic(PIC99, AtaGam(Gindex))
                 lngW = PIC99.Width - 2
                 ' PIC99 auto-sizes to the image and has a one-pixel FixedSingle border on each
                 ' side, so subtracting 2 gives the image's own pixel size. For example, an 800×600
@@ -191,7 +199,7 @@ Err_:
             Else
                 Me.LB11.Text = "ファイル名 : " & AtaGam(Gindex)
                 Me.LB12.Text = "ファイルサイズ : " & Format(FileLen(AtaGam(Gindex)), "#,###") & " Byte"
-                PIC99.Image = New Bitmap(Image.FromFile(AtaGam(Gindex)))
+                SetPic(PIC99, AtaGam(Gindex))
                 lngW = PIC99.Width - 2
                 lngH = PIC99.Height - 2
                 Me.LB13.Text = CStr(lngW) & "×" & CStr(lngH)
@@ -204,7 +212,7 @@ Err_:
         Dim Openfile1 As OpenFileDialog
         Openfile1 = New OpenFileDialog()
         With Openfile1
-            .InitialDirectory = AtaGam(Gindex)
+            .InitialDirectory = If(String.IsNullOrEmpty(AtaGam(Gindex)), AtaGam(Gindex), System.IO.Path.GetDirectoryName(AtaGam(Gindex)))
             If CltureFlg Then
                 .Filter = "Image file(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
             Else
@@ -213,9 +221,13 @@ Err_:
             .FilterIndex = 1
             .RestoreDirectory = True
             If Openfile1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                AtaGam(Gindex) = Openfile1.FileName
-                AtaUse(Gindex) = 1
-                PicBk(Gindex).Image = New Bitmap(Image.FromFile(AtaGam(Gindex)))
+                Try
+                    SetPic(PicBk(Gindex), Openfile1.FileName)
+                    AtaGam(Gindex) = Openfile1.FileName
+                    AtaUse(Gindex) = 1
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "IMAGE ERR")
+                End Try
             End If
         End With
         Application.DoEvents()
