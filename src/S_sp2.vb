@@ -111,7 +111,7 @@ Public Class S_sp2
         i = 0
         Do
             If AtaUse(i) = 1 Then
-                PicBk(i).Image = New Bitmap(Image.FromFile(AtaGam(i)))
+                PicBk(i).Image = LoadCopy(AtaGam(i))
             End If
             i = i + 1
         Loop Until i > 9
@@ -210,7 +210,7 @@ L0:
                 LB11.Text = "File name : " & AtaGam(Gindex)
                 LB12.Text = "File size : " & Format(FileLen(AtaGam(Gindex)), "#,###") & " Byte"
 
-                PIC99.Image = New Bitmap(Image.FromFile(AtaGam(Gindex)))
+                SetPicImage(PIC99, AtaGam(Gindex))
 
                 ' PIC99 holds the image only to read its pixel size, e.g. 800×600.
                 W = PIC99.Image.Width
@@ -227,7 +227,7 @@ L0:
                 LB11.Text = "ファイル名 : " & AtaGam(Gindex)
                 LB12.Text = "ファイルサイズ : " & Format(FileLen(AtaGam(Gindex)), "#,###") & " Byte"
 
-                PIC99.Image = New Bitmap(Image.FromFile(AtaGam(Gindex)))
+                SetPicImage(PIC99, AtaGam(Gindex))
 
                 W = PIC99.Image.Width
                 Hh = PIC99.Image.Height
@@ -248,7 +248,9 @@ L0:
 
         With ofd
 
-            .InitialDirectory = AtaGam(Gindex)
+            If AtaGam(Gindex) <> "" Then
+                .InitialDirectory = Path.GetDirectoryName(AtaGam(Gindex))
+            End If
 
             If CltureFlg Then
                 .Filter = "Image file(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG;*.bmp;*.gif;*.jpg;*.png"
@@ -262,12 +264,23 @@ L0:
 
             If ofd.ShowDialog() = DialogResult.OK Then
 
-                AtaGam(Gindex) = ofd.FileName
+                Dim bmp As Bitmap = Nothing
+                Try
+                    bmp = LoadCopy(ofd.FileName)
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "LOAD ERR")
+                End Try
 
-                ' Marking the slot used lets FileProHyo, called next, show the new file.
-                AtaUse(Gindex) = 1
+                If bmp IsNot Nothing Then
+                    AtaGam(Gindex) = ofd.FileName
 
-                PicBk(Gindex).Image = New Bitmap(Image.FromFile(AtaGam(Gindex)))
+                    ' Marking the slot used lets FileProHyo, called next, show the new file.
+                    AtaUse(Gindex) = 1
+
+                    Dim old As Image = PicBk(Gindex).Image
+                    PicBk(Gindex).Image = bmp
+                    If old IsNot Nothing Then old.Dispose()
+                End If
 
             End If
 
@@ -275,6 +288,18 @@ L0:
 
         Application.DoEvents()
 
+    End Sub
+
+    Private Function LoadCopy(ByVal fname As String) As Bitmap
+        Using src As Image = Image.FromFile(fname)
+            Return New Bitmap(src)
+        End Using
+    End Function
+
+    Private Sub SetPicImage(ByVal pb As PictureBox, ByVal fname As String)
+        Dim old As Image = pb.Image
+        pb.Image = LoadCopy(fname)
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
     Private Sub CmdUpd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdUpd.Click
