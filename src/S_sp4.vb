@@ -37,9 +37,11 @@ Public Class S_sp4
         End If
     End Sub
     Private Sub CmdS0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS0.Click
-        Dim ofs As New OpenFileDialog
+        Using ofs As New OpenFileDialog
         With ofs
-            .InitialDirectory = BackGamFNM
+            If BackGamFNM <> "" Then
+                .InitialDirectory = System.IO.Path.GetDirectoryName(BackGamFNM)
+            End If
             If CltureFlg = True Then
                 .Filter =
                 "Image file(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
@@ -54,6 +56,7 @@ Public Class S_sp4
                 TXT1.Text = BackGamFNM
             End If
         End With
+        End Using
     End Sub
 
     Private Sub CmdUpd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdUpd.Click
@@ -61,7 +64,7 @@ Public Class S_sp4
         On Error GoTo Err_
         Dim ret
         If CltureFlg = True Then
-            ret = MsgBox("Do you want to save your settings?", vbYesNo + vbQuestion + vbExclamation, "Confirmation")
+            ret = MsgBox("Do you want to save your settings?", vbYesNo + vbQuestion, "Confirmation")
         Else
             ret = MsgBox("設定を登録しますか？", vbYesNo + vbInformation, "確認")
         End If
