@@ -126,7 +126,7 @@ Public Class S_sp6
 
         ' The CPU notice shows only when blinking goes from off to on, so reloading with WakuUse
         ' already True stays silent.
-        If A_main.WakuUse = False Then
+        If A_main.WakuUse = False And Me.OP1.Checked = True Then
             Dim iRetCd As Long
             Dim TITL1, STR1, STR2, STR3, TTL As String
             If A_start.CltureFlg = True Then
@@ -242,7 +242,7 @@ Public Class S_sp6
         Dim iRetCd As Long
         If A_start.CltureFlg = True Then
             iRetCd = MsgBox("Do you want to default settings?", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "Confirmation")
-            Me.CmdTst3.Text = "TEST"
+            Me.CmdTst3.Text = If(TstR3, "STOP", "TEST")
         Else
             iRetCd = MsgBox("設定を初期値にしますか?", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
         End If
