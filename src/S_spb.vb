@@ -68,15 +68,15 @@ Public Class S_spb
             Case 0
                 OPD1.Checked = True
                 A_main.GamTrsLv = 0             '初期化させる
-                If IO.File.Exists(BackGamFNM) Then Fimage = New System.Drawing.Bitmap(Image.FromFile(BackGamFNM))
+                If IO.File.Exists(BackGamFNM) Then SetFimage(BackGamFNM)
             Case 1
                 OPD2.Checked = True
                 A_main.GamTrsLv = 1
-                Fimage = New System.Drawing.Bitmap(Image.FromFile(A_start.SllotSagyouFolder & "\trans7.png"))
+                SetFimage(A_start.SllotSagyouFolder & "\trans7.png")
             Case 2
                 OPD3.Checked = True
                 A_main.GamTrsLv = 2
-                Fimage = New System.Drawing.Bitmap(Image.FromFile(A_start.SllotSagyouFolder & "\trans7.png"))
+                SetFimage(A_start.SllotSagyouFolder & "\trans7.png")
         End Select
     End Sub
 
@@ -251,12 +251,12 @@ EER1:
             If GamW < GamH Then Nmax = GamW Else Nmax = GamH
             Gamen_Set()
             ' ○画面設定（スクロールバー初期値設定）
-            If GamTrsLv > 1 Then
-                ' This replaces the image Gamen_Set loaded. For level 1 it uses the background
-                ' file, where Gamen_Set used trans7.png.
-                Fimage = New System.Drawing.Bitmap(Image.FromFile(A_start.SllotSagyouFolder & "\trans7.png"))
-            Else
-                Fimage = New System.Drawing.Bitmap(Image.FromFile(BackGamFNM))
+            If GamTrsLv >= 1 Then
+                ' This replaces the image Gamen_Set loaded. For level 1 it uses trans7.png,
+                ' as Gamen_Set does.
+                SetFimage(A_start.SllotSagyouFolder & "\trans7.png")
+            ElseIf IO.File.Exists(BackGamFNM) Then
+                SetFimage(BackGamFNM)
             End If
             ST_DRM_H = DRM_H
             ST_GamTrsLv = GamTrsLv
@@ -303,11 +303,21 @@ EER1:
         'ファイルストリームの作成
         Dim fs As New FileStream(filename, FileMode.Open, FileAccess.Read)
         'Imageインスタンスの作成
-        Dim im As Image = Image.FromStream(fs)
+        Dim src As Image = Image.FromStream(fs)
+        Dim im As Image = New Bitmap(src)
+        src.Dispose()
         'ファイルを閉じる
         fs.Close()
         Return im
     End Function
+
+    Private Sub SetFimage(ByVal path As String)
+        Dim src As Image = Image.FromFile(path)
+        Dim old As Image = Fimage
+        Fimage = New System.Drawing.Bitmap(src)
+        src.Dispose()
+        If Not old Is Nothing Then old.Dispose()
+    End Sub
     'S_spb ふぉーむ
     Private Sub HensuuSet()
         ' ○初期設定（B)
@@ -401,6 +411,8 @@ EER1:
         'ドラムの描画枠内目印
         If GamTrsLv >= 2 Then
             'GamTrsLv=2は全透過は除く
+            P1.Dispose()
+            g1.Dispose()
             Return
         End If
         ' ○マージンのため内側にドラム枠内を描画する
@@ -419,6 +431,7 @@ EER1:
         wky2 = PIC1.Height + WakuW        'H=3/2*DRM_H + WakuW
         g1.DrawRectangle(dmy1, wkx1, wky1, wkx2, wky2)
         dmy1.Dispose()
+        P1.Dispose()
         g1.Dispose()
     End Sub
 
@@ -477,8 +490,8 @@ EER1:
         If DrmZoom < 20 Then DrmZoom = 20           '極小
         LB1.Text = DrmZoom
         DRM_H += snd                                           'ドラムサイズ
-        ' DRM_H is held between 20 and the screen height.
-        If DRM_H > GAM_H Then DRM_H = GAM_H                      '極大
+        ' DRM_H is held between 20 and Nmax, the largest size that fits the screen.
+        If DRM_H > Nmax Then DRM_H = Nmax                      '極大
         If DRM_H < 20 Then DRM_H = 20                          '極小
         ' These locals hide the W1 and H1 fields, which keep the size last set by HensuuSet.
         Dim W1, H1 As Short
@@ -603,7 +616,7 @@ EER1:
         ' With no background file, GamTrsLv still becomes 0, but the previous image stays and no
         ' repaint is requested.
         If IO.File.Exists(BackGamFNM) Then
-            Fimage = New System.Drawing.Bitmap(Image.FromFile(BackGamFNM))
+            SetFimage(BackGamFNM)
             MouseUpFlg = True
             Me.Invalidate()
         End If
@@ -613,14 +626,14 @@ EER1:
         GamTrsLv = 1
         ' Levels 1 and 2 use the same image; GamTrsLv alone decides in S_spb_Paint whether the
         ' reel frame is drawn.
-        Fimage = New System.Drawing.Bitmap(Image.FromFile(A_start.SllotSagyouFolder & "\trans7.png"))
+        SetFimage(A_start.SllotSagyouFolder & "\trans7.png")
         MouseUpFlg = True
         Me.Invalidate()
     End Sub
     '全透過
     Private Sub OPD3_Click(sender As Object, e As EventArgs) Handles OPD3.Click
         GamTrsLv = 2
-        Fimage = New System.Drawing.Bitmap(Image.FromFile(A_start.SllotSagyouFolder & "\trans7.png"))
+        SetFimage(A_start.SllotSagyouFolder & "\trans7.png")
         MouseUpFlg = True
         Me.Invalidate()
     End Sub
@@ -656,7 +669,7 @@ EER1:
         PIC1.Left = DrmPlaceX
         PIC1.Top = DrmPlaceY
         GamTrsLv = 2
-        Fimage = New System.Drawing.Bitmap(Image.FromFile(A_start.SllotSagyouFolder & "\trans7.png"))
+        SetFimage(A_start.SllotSagyouFolder & "\trans7.png")
         ' Setting Checked in code does not raise Click, so GamTrsLv and Fimage are set directly
         ' above instead of through OPD3_Click.
         OPD3.Checked = True
@@ -690,7 +703,7 @@ EER1:
         PIC1.Left = DrmPlaceX
         PIC1.Top = DrmPlaceY
         GamTrsLv = 2
-        Fimage = New System.Drawing.Bitmap(Image.FromFile(A_start.SllotSagyouFolder & "\trans7.png"))
+        SetFimage(A_start.SllotSagyouFolder & "\trans7.png")
         OPD3.Checked = True
         MouseUpFlg = True
         Me.Invalidate()
@@ -722,7 +735,7 @@ EER1:
         PIC1.Left = DrmPlaceX
         PIC1.Top = DrmPlaceY
         GamTrsLv = 2
-        Fimage = New System.Drawing.Bitmap(Image.FromFile(A_start.SllotSagyouFolder & "\trans7.png"))
+        SetFimage(A_start.SllotSagyouFolder & "\trans7.png")
         OPD3.Checked = True
         MouseUpFlg = True
         Me.Invalidate()

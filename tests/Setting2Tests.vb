@@ -27,15 +27,16 @@ Public Class Setting2Tests
     ' Size/Position (S_spb): the wheel on the drums resizes them; Save writes kankyou7/g.dat and rebuilds the strip.
     <Fact>
     Sub DrumSizeIsSavedAndTheStripRebuilt()
-        NewDataSet()
+        RegisteredDataSet()
         StartAnswering()
         KanriRead()
         Dim size As Long = DRM_H
         Dim screen = Screens.S_spb
-        ShowAndDo(screen, Sub()
-                              Raise(screen.PIC1, "MouseWheel", Mouse(MouseButtons.None, 120))
-                              screen.CmdUpd.PerformClick()
-                          End Sub)
+        Dialogs.OnShown("S_spb") = Sub() ' once its first Paint, which runs DoEvents, is over
+                                       Raise(screen.PIC1, "MouseWheel", Mouse(MouseButtons.None, 120))
+                                       screen.CmdUpd.PerformClick()
+                                   End Sub
+        screen.ShowDialog()
         KanReadG()
         Assert.Equal(size + 5, DrmSizeValue)
         Assert.False(DrmSizeA)
