@@ -61,8 +61,8 @@ Public Class S_spb_gam
         Dim IX, IY As Long
 
         If System.IO.File.Exists(BackGamFNM) Then
-            PICX.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
-            PIC99.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
+            Call SetPicImage(PICX, BackGamFNM)
+            Call SetPicImage(PIC99, BackGamFNM)
             ' PIC99 holds the image only to read its pixel size.
             IX = PIC99.Image.Width
             IY = PIC99.Image.Height
@@ -155,7 +155,7 @@ L0:
         Dim SFD As New OpenFileDialog()
 
         With SFD
-            .InitialDirectory = BackGamFNM
+            .InitialDirectory = If(BackGamFNM = "", "", Path.GetDirectoryName(BackGamFNM))
 
             If CltureFlg = True Then
             Else
@@ -168,9 +168,17 @@ L0:
             .FilterIndex = 1
             .RestoreDirectory = True
             If SFD.ShowDialog() = DialogResult.OK Then
-                BackGamFNM = SFD.FileName
-                BkSpUse = 1
-                PICX.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
+                Try
+                    Call SetPicImage(PICX, SFD.FileName)
+                    BackGamFNM = SFD.FileName
+                    BkSpUse = 1
+                Catch ex As Exception
+                    If CltureFlg = True Then
+                        MsgBox("Unable to display images.", MsgBoxStyle.Exclamation, "ERROR")
+                    Else
+                        MsgBox("画像の表示ができません。", MsgBoxStyle.Exclamation, "ERROR")
+                    End If
+                End Try
 
             End If
         End With
@@ -204,7 +212,7 @@ L0:
                 LB11.Text = "File name : " & BackGamFNM
                 LB12.Text = "File size : " & Format(FileLen(BackGamFNM), "#,###") & " Byte"
 
-                PIC99.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
+                Call SetPicImage(PIC99, BackGamFNM)
                 IX = PIC99.Image.Width
                 IY = PIC99.Image.Height
 
@@ -215,7 +223,7 @@ L0:
                 LB11.Text = "ファイル名 : " & BackGamFNM
                 LB12.Text = "ファイルサイズ : " & Format(FileLen(BackGamFNM), "#,###") & " Byte"
 
-                PIC99.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
+                Call SetPicImage(PIC99, BackGamFNM)
                 IX = PIC99.Image.Width
                 IY = PIC99.Image.Height
 
@@ -235,7 +243,7 @@ L0:
         Dim IX As Long
 
         If CltureFlg = True Then
-            IX = MsgBox("Do you want to save your settings?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Confirmation")
+            IX = MsgBox("Do you want to save your settings?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirmation")
         Else
             IX = MsgBox("設定を登録しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
         End If
@@ -286,6 +294,14 @@ L0:
         ' A dialog shown with ShowDialog is not disposed when it closes, so it is disposed here.
         ' Each opening therefore needs a new instance.
         Dispose()
+    End Sub
+
+    Private Sub SetPicImage(ByVal Pic As PictureBox, ByVal FNM As String)
+        Dim OldImg As System.Drawing.Image = Pic.Image
+        Using Img As System.Drawing.Image = System.Drawing.Image.FromFile(FNM)
+            Pic.Image = New Bitmap(Img)
+        End Using
+        If OldImg IsNot Nothing Then OldImg.Dispose()
     End Sub
 
 End Class
