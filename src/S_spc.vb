@@ -123,9 +123,11 @@ Public Class S_spc
         End If
 
         '***
-        PIC2.Image = New Bitmap(System.Drawing.Image.FromFile(BkSpGamFl(0)))   '標準
-        '***
-        BackGamG = New Bitmap(System.Drawing.Image.FromFile(BkSpGamFl(0)))     '標準
+        Using SrcImg As Image = System.Drawing.Image.FromFile(BkSpGamFl(0))
+            PIC2.Image = New Bitmap(SrcImg)   '標準
+            '***
+            BackGamG = New Bitmap(SrcImg)     '標準
+        End Using
         ' BackGamG is loaded separately from PIC2's image; its size supplies the original
         ' dimensions and the aspect ratio.
         BackGamH = BackGamG.Height
@@ -473,19 +475,19 @@ Public Class S_spc
     Private Sub PIC2_MouseUp(sender As Object, e As MouseEventArgs) Handles PIC2.MouseUp
         Me.Cursor = Cursors.Default       'マウスポインタを標準の形に
         PicPt2 = e.Location         'マウスの点の座標（Picture2コントロール内）
-        If PIC2.Left < 0 Then
-            PIC2.Left = 0
-        End If
         ' Keeps the background on screen: left edge at least 0, right edge at most GAM_W, and the
-        ' same for top and bottom.
+        ' same for top and bottom; the left and top limits win when the background is larger.
         If PIC2.Left > (GAM_W - PIC2.Width) Then
             PIC2.Left = GAM_W - PIC2.Width
         End If
-        If PIC2.Top < 0 Then
-            PIC2.Top = 0
+        If PIC2.Left < 0 Then
+            PIC2.Left = 0
         End If
         If PIC2.Top > (GAM_H - PIC2.Height) Then
             PIC2.Top = GAM_H - PIC2.Height
+        End If
+        If PIC2.Top < 0 Then
+            PIC2.Top = 0
         End If
         BkSpXX = PIC2.Left
         BkSpYY = PIC2.Top
