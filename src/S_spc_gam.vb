@@ -98,7 +98,7 @@ Public Class S_spc_gam
         With OpfClg
             '[ファイルの場所]を指定する
             'デフォルトでWindowsがサポートする画像ファイル (.bmp .gif .jpg .png)を選択可能としておく
-            .InitialDirectory = A_main.BkSpGamFl(Gindex)
+            If Not String.IsNullOrEmpty(A_main.BkSpGamFl(Gindex)) Then .InitialDirectory = System.IO.Path.GetDirectoryName(A_main.BkSpGamFl(Gindex))
 
 
             If A_start.CltureFlg = True Then
@@ -120,10 +120,18 @@ Public Class S_spc_gam
             If OpfClg.ShowDialog = Windows.Forms.DialogResult.OK Then
                 A_main.BkSpGamFl(Gindex) = OpfClg.FileName
                 BkSpUse(Gindex) = 1
-                PicBk(Gindex).Image = New Bitmap(System.Drawing.Bitmap.FromFile(A_main.BkSpGamFl(Gindex)))
+                LoadPicImage(PicBk(Gindex), A_main.BkSpGamFl(Gindex))
             End If
         End With
         Application.DoEvents()
+    End Sub
+
+    Private Sub LoadPicImage(ByVal pic As PictureBox, ByVal path As String)
+        Dim oldImg As Image = pic.Image
+        Using src As Image = System.Drawing.Bitmap.FromFile(path)
+            pic.Image = New Bitmap(src)
+        End Using
+        If oldImg IsNot Nothing Then oldImg.Dispose()
     End Sub
 
     Private Sub FileProHyo()
@@ -156,7 +164,7 @@ Public Class S_spc_gam
                 LB11.Text = "File name : " & A_main.BkSpGamFl(Gindex)
                 ' "#,###" groups thousands, e.g. 1234567 becomes "1,234,567".
                 LB12.Text = "File size : " & Format(FileLen(A_main.BkSpGamFl(Gindex)), "#,###") & " Byte"
-                PIC99.Image = New Bitmap(System.Drawing.Bitmap.FromFile(A_main.BkSpGamFl(Gindex)))
+                LoadPicImage(PIC99, A_main.BkSpGamFl(Gindex))
                 ' PIC99 holds the image only to read its pixel size, e.g. 800×600.
                 W = PIC99.Image.Width
                 H = PIC99.Image.Height
@@ -165,7 +173,7 @@ Public Class S_spc_gam
             Else
                 LB11.Text = "ファイル名 : " & A_main.BkSpGamFl(Gindex)
                 LB12.Text = "ファイルサイズ : " & Format(FileLen(A_main.BkSpGamFl(Gindex)), "#,###") & " Byte"
-                PIC99.Image = New Bitmap(System.Drawing.Bitmap.FromFile(A_main.BkSpGamFl(Gindex)))
+                LoadPicImage(PIC99, A_main.BkSpGamFl(Gindex))
                 W = PIC99.Image.Width
                 H = PIC99.Image.Height
                 LB13.Text = W & "×" & H
@@ -220,9 +228,9 @@ Public Class S_spc_gam
             ' A cleared slot holds "", which fails this check, so it is marked unused rather than
             ' loaded.
             If System.IO.File.Exists(A_main.BkSpGamFl(L1)) Then
-                PicBk(L1).Image = New Bitmap(System.Drawing.Bitmap.FromFile(A_main.BkSpGamFl(L1)))
+                LoadPicImage(PicBk(L1), A_main.BkSpGamFl(L1))
 
-                PIC99.Image = New Bitmap(System.Drawing.Bitmap.FromFile(A_main.BkSpGamFl(L1)))
+                LoadPicImage(PIC99, A_main.BkSpGamFl(L1))
                 Dim W = PIC99.Image.Width
                 Dim H = PIC99.Image.Height
                 ' Same aspect scaling as in FileProHyo: 240 * 600 / 800 = 180.
@@ -275,14 +283,15 @@ L0:
                 Else
                     ' The slot name in this message is always English, even when the rest of the
                     ' text is Japanese.
-                    GamSyuS(0) = "Standby"
-                    GamSyuS(1) = "Action"
-                    GamSyuS(2) = "Reach"
-                    GamSyuS(3) = "Hit"
+                    Dim EngS(3) As String
+                    EngS(0) = "Standby"
+                    EngS(1) = "Action"
+                    EngS(2) = "Reach"
+                    EngS(3) = "Hit"
                     If A_start.CltureFlg = True Then
-                        RESU = MsgBox("Cannot confirm Background image! " & "(" & GamSyuS(I) & ")" & vbCrLf & "Please set a background image.", MsgBoxStyle.Exclamation, "ERROR")
+                        RESU = MsgBox("Cannot confirm Background image! " & "(" & EngS(I) & ")" & vbCrLf & "Please set a background image.", MsgBoxStyle.Exclamation, "ERROR")
                     Else
-                        RESU = MsgBox("背景を確認できません!" & "(" & GamSyuS(I) & ")" & vbCrLf & "背景画像を設定してください。", MsgBoxStyle.Exclamation, "ERROR")
+                        RESU = MsgBox("背景を確認できません!" & "(" & EngS(I) & ")" & vbCrLf & "背景画像を設定してください。", MsgBoxStyle.Exclamation, "ERROR")
                     End If
 
                     Exit Sub
@@ -367,12 +376,17 @@ L0:
 
             ' Reads the pixel from the standby file at the click position in PIC99, not from the
             ' image PIC99 is showing.
-            Dim bmp As Bitmap = New Bitmap(System.Drawing.Bitmap.FromFile(A_main.BkSpGamFl(0)))
-            'クリックした位置の色を取得
-            Dim c As Color = bmp.GetPixel(e.X, e.Y)
-            'フォームに色を表示
-            LB1.Text = c.ToString & ":a=" & c.A
-            LB2.Text = e.X & ":" & e.Y
+            If System.IO.File.Exists(A_main.BkSpGamFl(0)) Then
+                Using src As Image = System.Drawing.Bitmap.FromFile(A_main.BkSpGamFl(0))
+                    Using bmp As Bitmap = New Bitmap(src)
+                        'クリックした位置の色を取得
+                        Dim c As Color = bmp.GetPixel(e.X, e.Y)
+                        'フォームに色を表示
+                        LB1.Text = c.ToString & ":a=" & c.A
+                        LB2.Text = e.X & ":" & e.Y
+                    End Using
+                End Using
+            End If
 
 
         End If
@@ -396,6 +410,8 @@ L0:
 
             g.DrawImage(b, New Rectangle(New Point(), b.Size),
                     0, 0, b.Width, b.Height, GraphicsUnit.Pixel, ia)
+            g.Dispose()
+            ia.Dispose()
             PIC99.Image = b
         End If
 
