@@ -106,7 +106,7 @@ Public Class S_tr1
              "CSVﾌｧｲﾙ|*.CSV"
             End If
 
-            SaveFileDialog1.ShowDialog()
+            If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             FLname5 = SaveFileDialog1.FileName
 
@@ -116,7 +116,7 @@ Public Class S_tr1
                 FLname5 = FLname5 & ".CSV"
             End If
 
-            ' An empty name, for example from a cancelled dialog, has become ".CSV" and is
+            ' An empty name has become ".CSV" and is
             ' rejected here.
             If UCase$(FLname5) = ".CSV" Then
                 If CltureFlg = True Then
@@ -241,7 +241,12 @@ Public Class S_tr1
         Dim AAFL As Integer : AAFL = FreeFile()
 
         FileClose(AAFL)
-        FileOpen(AAFL, FLname5, OpenMode.Output)
+        Try
+            FileOpen(AAFL, FLname5, OpenMode.Output)
+        Catch
+            FileClose(FL)
+            Throw
+        End Try
 
         BB01 = CLng(FileLen(LogFlname) / Len(JYU2))
 

@@ -60,7 +60,8 @@ Module Dialogs
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
                 Return
             End If
-            If f.GetType().Name = "DialogForm" Then ' Mono's file dialog: type the file name, press Open
+            If f.GetType().Name = "DialogForm" Then ' Mono's file dialog: type the file name, press Open (Cancel for none)
+                If FileToPick Is Nothing Then CType(f.CancelButton, Button).PerformClick() : Return
                 f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileToPick
                 CType(f.AcceptButton, Button).PerformClick()
                 Return

@@ -30,6 +30,11 @@ Public Class ToolsTests
                               screen.CmdHyo.PerformClick()
                               filtered = screen.List1.Items.Count
                               screen.CmdCsv.PerformClick()
+                              FileToPick = Nothing ' a second export of all the records, cancelled, keeps the first file
+                              screen.CB1.SelectedIndex = 0
+                              screen.CmdHyo.PerformClick()
+                              screen.CmdCsv.PerformClick()
+                              screen.CB1.SelectedIndex = 2
                               screen.OP2.Checked = True
                               screen.CmdUpd.PerformClick()
                           End Sub)
