@@ -15,7 +15,7 @@ Public Class S_tr6
 
         If A_start.CltureFlg Then
             InG_retValue = MsgBox("All settings will return to factory defaults at next startup." & vbCrLf &
-                              "Do you want to run it?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Check")
+                              "Do you want to run it?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Check")
 
             ' Any answer but Yes leaves the settings untouched.
             If InG_retValue <> vbYes Then
@@ -23,7 +23,7 @@ Public Class S_tr6
             End If
         Else
             InG_retValue = MsgBox("次回の起動時にすべての設定が出荷時に戻ります。" & vbCrLf &
-                              "実行しますか?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "確認")
+                              "実行しますか?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "確認")
 
             If InG_retValue <> vbYes Then
                 Exit Sub
