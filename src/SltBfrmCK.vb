@@ -59,7 +59,9 @@ Public Class SltBfrmCK
         Dim BKEXTN As String = RAWEX.ToUpper
 
         Dim MovBmp As Image
-        MovBmp = New Bitmap(Image.FromFile(BkSpGamFl(BkGamNoCk)))
+        Using SrcImg As Image = Image.FromFile(BkSpGamFl(BkGamNoCk))
+            MovBmp = New Bitmap(SrcImg)
+        End Using
         Dim g As Graphics
         g = Graphics.FromImage(MovBmp)
 
@@ -72,13 +74,18 @@ Public Class SltBfrmCK
 
         ' Only exact (0,0,0) pixels are remapped; near-black is left as it is.
         g.DrawImage(MovBmp, New Rectangle(0, 0, MovBmp.Size.Width, MovBmp.Size.Height), 0, 0, MovBmp.Width, MovBmp.Height, GraphicsUnit.Pixel, att)
+        g.Dispose()
+        att.Dispose()
 
         If BKEXTN = "PNG" Or BKEXTN = "GIF" Then
             TrsFlg = True
             BkImage = MovBmp
         Else
             TrsFlg = False
-            BkImage = New Bitmap(Image.FromFile(BkSpGamFl(BkGamNoCk)))
+            MovBmp.Dispose()
+            Using SrcImg2 As Image = Image.FromFile(BkSpGamFl(BkGamNoCk))
+                BkImage = New Bitmap(SrcImg2)
+            End Using
         End If
     End Sub
 
