@@ -13,6 +13,7 @@ Public Class SltHyo
     Dim GAM_W2 As Integer
     'メニューロード
     Private Sub SltHyo_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
         MyBase.Dispose()
         Sltmain.Visible = True
     End Sub
@@ -109,7 +110,9 @@ Public Class SltHyo
         End If
         ''------- フォントサイズスタート--------
         For ix = 20 To 400 Step 2
+            Dim oldFont As Font = LB1.Font
             LB1.Font = New Font(LB1.Font.Name, ix, LB1.Font.Style)
+            If ix > 20 Then oldFont.Dispose()
             If LB1.Width > 0.9 * GAM_W2 Then
                 Exit For
             End If
