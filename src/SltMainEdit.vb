@@ -207,7 +207,9 @@ Public Class SltMainEdit
         ' A background is loaded only at level 0; otherwise PIC1 keeps no image.
         If GamTrsLv = 0 Then
             PIC1.SizeMode = PictureBoxSizeMode.CenterImage
-            PIC1.Image = New Bitmap(Image.FromFile(BackGamFNM))
+            Using BackImg As Image = Image.FromFile(BackGamFNM)
+                PIC1.Image = New Bitmap(BackImg)
+            End Using
 
         End If
 
@@ -235,10 +237,15 @@ Public Class SltMainEdit
         Dim bmpImg As FileStream
         bmpImg = New FileStream(SllotDataFolder & "\drmwork.bmp", FileMode.Open)
 
-        DRMG(0).Image = Image.FromStream(bmpImg)
-        DRMG(1).Image = Image.FromStream(bmpImg)
-        DRMG(2).Image = Image.FromStream(bmpImg)
-        bmpImg.Close()
+        Try
+            Using SrcImg As Image = Image.FromStream(bmpImg)
+                DRMG(0).Image = New Bitmap(SrcImg)
+                DRMG(1).Image = New Bitmap(SrcImg)
+                DRMG(2).Image = New Bitmap(SrcImg)
+            End Using
+        Finally
+            bmpImg.Close()
+        End Try
 
         DRMG(0).Top = 0
         DRMG(1).Top = 0
@@ -751,6 +758,12 @@ E000:
                     y1 = y1 + (e.Y - mouseDownPosition.Y)
 
             End Select
+
+            PicBack.SetBounds(x1, y1, w1, h1)
+            wkx1 = PicBack.Left - WakuW / 2
+            wky1 = PicBack.Top - WakuW / 2
+            wkx2 = PicBack.Width + WakuW
+            wky2 = PicBack.Height + WakuW
 
         End If
         PIC1.Invalidate()
