@@ -85,6 +85,8 @@ Public Class Sltmain
     Dim WakuFLG As Integer
     Dim SndWait As Integer
     Dim DrmForw As Integer
+    Dim StopCur As Cursor
+    Dim GoCur As Cursor
     Dim Load_Flg As Boolean '実行の時にON
     Dim MltNo As Short      '複数起動可能を選択
     Dim XOD2 As String      '起動ファイル名　
@@ -156,7 +158,9 @@ Public Class Sltmain
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable '□フレームを表示にする
             'メニューパネルON
             If Application.OpenForms.OfType(Of SltBfrm)().Any() Then
-                Me.BackgroundImage = New Bitmap(Image.FromFile(BkSpGamFl(0)))
+                Using bkImg As Image = Image.FromFile(BkSpGamFl(0))
+                    Me.BackgroundImage = New Bitmap(bkImg)
+                End Using
                 SltBfrm.Visible = False
             End If
             Exit Sub
@@ -511,7 +515,9 @@ Public Class Sltmain
         If GamTrsLv = 0 Then
             '背景設定(貼り付け)
             Me.BackgroundImageLayout = ImageLayout.Stretch
-            Me.BackgroundImage = New Bitmap(Image.FromFile(BackGamFNM))
+            Using bkImg As Image = Image.FromFile(BackGamFNM)
+                Me.BackgroundImage = New Bitmap(bkImg)
+            End Using
         End If
         If IDnum = False Then
             CmdSample.Width = CType(wkx2, Integer)
@@ -598,9 +604,11 @@ Public Class Sltmain
         Next IDX
         Dim filecheck As Long
         Dim fileStream As New System.IO.FileStream(SllotSagyouFolder + "\drmwork.bmp", System.IO.FileMode.Open)
-        DRMG(0).Image = System.Drawing.Image.FromStream(fileStream)
-        DRMG(1).Image = System.Drawing.Image.FromStream(fileStream)
-        DRMG(2).Image = System.Drawing.Image.FromStream(fileStream)
+        Dim drmSrc As Image = System.Drawing.Image.FromStream(fileStream)
+        DRMG(0).Image = New Bitmap(drmSrc)
+        DRMG(1).Image = New Bitmap(drmSrc)
+        DRMG(2).Image = New Bitmap(drmSrc)
+        drmSrc.Dispose()
         fileStream.Close()
         DRMG(0).Top = 0
         DRMG(1).Top = 0
@@ -750,7 +758,11 @@ Public Class Sltmain
                 ' path leaves StpFrshGam False, so DRM_Stop falls back to a plain timed wait.
                 If SD1 = SD2 And SD2 = SD3 Then
                     If Trim(AtaGam(SD1 - 1)) <> "" Then
-                        PIC1.Image = New Bitmap(Image.FromFile(AtaGam(SD1 - 1)))
+                        Dim oldImg As Image = PIC1.Image
+                        Using atImg As Image = Image.FromFile(AtaGam(SD1 - 1))
+                            PIC1.Image = New Bitmap(atImg)
+                        End Using
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                         StpFrshGam = True
                     Else
                         PIC1.Image = Nothing
@@ -760,9 +772,9 @@ Public Class Sltmain
             End If
             ' Pattern 15 first lands all three drums on the last symbol and keeps the real result
             ' in PreSD1..3 for DRM_RCHSTP7 to restore. If the real symbol already is the last one,
-            ' the ordinary stop 1 is used instead.
+            ' or the last one would not start a reach, the ordinary stop 1 is used instead.
             If StopPT = 15 Then
-                If SD1 = Drm_suu Then
+                If SD1 = Drm_suu Or Drm_suu >= ReachCut Then
                     StopPT = 1
                 Else
                     PreSD1 = SD1
@@ -2801,20 +2813,22 @@ kak1_r:
     ''' <summary>
     ''' Sets BotNow and the cursor for each stage. The key and mouse handlers compare BotNow with
     ''' the literal "ストップして", so that text must stay in step with them. The cursor icons come from
-    ''' the data folder and are loaded on every call.
+    ''' the data folder and are loaded once, on first use.
     ''' </summary>
     Private Sub BOTHYO(ByVal BotDM As String)
         BotNow = BotDM
         Select Case BotDM
             Case "ストップ"
                 BotNow = "ストップして"
-                Me.Cursor = New Cursor(SllotDataFolder + "\stop2.ico")
+                If StopCur Is Nothing Then StopCur = New Cursor(SllotDataFolder + "\stop2.ico")
+                Me.Cursor = StopCur
             Case "加速"
                 BotNow = "まわるよ！"
                 Me.Cursor = System.Windows.Forms.Cursors.No
             Case "スタート"
                 Call WakuPaintStart()
-                Me.Cursor = New Cursor(SllotDataFolder + "\go2.ico")
+                If GoCur Is Nothing Then GoCur = New Cursor(SllotDataFolder + "\go2.ico")
+                Me.Cursor = GoCur
                 BotNow = "スロットして"
             Case "減速"
                 BotNow = "とまるよ！"
@@ -3003,7 +3017,7 @@ kak1_r:
         FileClose(Fno)
         FileOpen(Fno, LogFlname, OpenMode.Output)
         FileClose(Fno)
-        System.IO.File.Delete(CStr(Fno))
+        System.IO.File.Delete(LogFlname)
         Exit Sub
 L10:
         FileClose(Fno)

@@ -67,7 +67,8 @@ Public Class GameMenuTests
     End Sub
 
     ' Reach patterns 15 and 16 park the drums off the drawn prize and restore it (PreSD1..3) before the stop: a
-    ' win stopped by either ends with all three drums on the prize and is logged as that prize.
+    ' win stopped by either ends with all three drums on the prize and is logged as that prize. Where the last
+    ' symbol would start no reach (ReachCut), pattern 15 gives way to the ordinary stop 1.
     <Fact>
     Sub SpecialReachWinsStopOnThePrize()
         ReadyToPlay()
@@ -75,7 +76,7 @@ Public Class GameMenuTests
         For i = 0 To 7
             HONSUU(i) = 0 : KAK_P1(i) = 0
         Next
-        HONSUU(3) = 2 : ZENSUU = 2 : KAK_OUT1 = 0 : 残本数 = 2
+        HONSUU(3) = 3 : ZENSUU = 3 : KAK_OUT1 = 0 : 残本数 = 3
         RndSetWrite()
         UsrRndInit()
         UsrRndWrite()
@@ -84,15 +85,15 @@ Public Class GameMenuTests
         Dim game = Screens.Sltmain
         ShowAndDo(game, Sub()
                             SpKakuRL(0) = -1 : SpKakuRL(1) = 0 : SpKakuRL(2) = 0 : SpKakuRL(3) = 0
-                            For Each last In {101, 0} ' SpKakuRL(4) 101 gives pattern 15, 0 gives 16
-                                SpKakuRL(4) = last
+                            For Each spin In {(101, 9), (0, 9), (101, 7)} ' SpKakuRL(4) 101 gives pattern 15, 0 gives 16
+                                SpKakuRL(4) = spin.Item1 : ReachCut = spin.Item2
                                 game.AllControl_MouseDown(game.Drmg0, Mouse(MouseButtons.Left))
                             Next
                             game.Close()
                         End Sub)
         Dim fno As Integer = FreeFile()
         FileOpen(fno, LogFlname, OpenMode.Random, , , Len(New RTDATA))
-        For Each draw In {(1, "15"), (2, "16")}
+        For Each draw In {(1, "15"), (2, "16"), (3, "1")}
             Dim record As New RTDATA
             FileGet(fno, record, draw.Item1)
             Assert.Equal({"4", "4", "4", "4", draw.Item2}, {record.DR2, record.DR3, record.DR4, record.DR5, record.DR8}.Select(Function(f) Trim(f)))
