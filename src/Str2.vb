@@ -141,7 +141,7 @@ Public Class Str2
             Exit Sub
         End If
 
-        ' Any error in the dialog or the file writing leaves the handler without a message.
+        ' Any error in the dialog or the file writing closes the file and shows a message.
         On Error GoTo Exit_Click
         If A_start.CltureFlg = True Then
             SaveFileDialog1.Title = "Save text file"
@@ -185,6 +185,12 @@ Public Class Str2
         Exit Sub
 
 Exit_Click:
+        FileClose(fileno1)
+        If A_start.CltureFlg = True Then
+            nn = MsgBox("Could not save the file." & vbCrLf & Err.Description, MsgBoxStyle.Exclamation, "Caution")
+        Else
+            nn = MsgBox("保存できませんでした。" & vbCrLf & Err.Description, MsgBoxStyle.Exclamation, "注意")
+        End If
         Exit Sub
 
     End Sub
