@@ -25,7 +25,9 @@ Public Class Ut01
                 Me.Height = GamH3
             End If
             Me.BackgroundImageLayout = ImageLayout.Stretch
-            Me.BackgroundImage = New System.Drawing.Bitmap(Image.FromFile(AtaGamFT))
+            Using img As Image = Image.FromFile(AtaGamFT)
+                Me.BackgroundImage = New System.Drawing.Bitmap(img)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "LOAD ERR")
         End Try
