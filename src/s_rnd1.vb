@@ -472,7 +472,7 @@ ERR_CmdUpd:
         End If
         If e.KeyCode = Keys.Up Then
             e.Handled = True
-            Txts(Drm_suu - 1).Focus()
+            Txta(Drm_suu - 1).Focus()
             Exit Sub
         End If
     End Sub
