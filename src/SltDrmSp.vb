@@ -473,7 +473,9 @@ Public Class SltDrmSp
 
         If GamTrsLv = 0 Then
             Me.BackgroundImageLayout = ImageLayout.Stretch
-            Me.BackgroundImage = New Bitmap(Bitmap.FromFile(BackGamFNM))
+            Using bkImg As Image = Bitmap.FromFile(BackGamFNM)
+                Me.BackgroundImage = New Bitmap(bkImg)
+            End Using
         End If
 
     End Sub
@@ -495,7 +497,10 @@ Public Class SltDrmSp
 
         '画像の設定
 
-        Dim DSET1 As Image = New Bitmap(Bitmap.FromFile(SllotSagyouFolder & "\drmwork.bmp"))
+        Dim DSET1 As Image
+        Using drmImg As Image = Bitmap.FromFile(SllotSagyouFolder & "\drmwork.bmp")
+            DSET1 = New Bitmap(drmImg)
+        End Using
 
         DRMG(0).Image = DSET1
         DRMG(1).Image = DSET1
