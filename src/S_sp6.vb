@@ -282,7 +282,7 @@ Public Class S_sp6
         On Error GoTo L0
         Dim iRetCd As Long
         If A_start.CltureFlg = True Then
-            iRetCd = MsgBox("Do you want to save your settings?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirmation")
+            iRetCd = MsgBox("Do you want to save your settings?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirmation")
         Else
             iRetCd = MsgBox("設定を登録しますか？", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "確認")
         End If

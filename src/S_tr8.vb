@@ -8,7 +8,7 @@ Public Class S_tr8
         On Error GoTo ERR_SYORI
         Dim iRct As Long
         If A_start.CltureFlg = True Then
-            iRct = MsgBox("Do you want to save your settings?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirmation")
+            iRct = MsgBox("Do you want to save your settings?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirmation")
         Else
             iRct = MsgBox("設定を登録しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
         End If
