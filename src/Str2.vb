@@ -150,11 +150,11 @@ Public Class Str2
             SaveFileDialog1.Title = "テキストファイルの保存"
             SaveFileDialog1.Filter = "ﾃｷｽﾄﾌｧｲﾙ|*.TXT"
         End If
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         wfn = SaveFileDialog1.FileName
 
-        ' The four-space padding lets Right take 4 characters from short names. A cancelled dialog
-        ' gives an empty name, which becomes ".TXT" and is caught below.
+        ' The four-space padding lets Right take 4 characters from short names. An empty name
+        ' becomes ".TXT" and is caught below.
         If UCase(A_string.Right("    " & (wfn.ToUpper), 4)) <> ".TXT" Then
             wfn = wfn & ".TXT"
         End If
