@@ -460,7 +460,7 @@ Partial Class S_sp2
         '
         'ToolTip1
         '
-        Me.ToolTip1.ToolTipTitle = "選択中の画面をクリアします。"
+        Me.ToolTip1.ToolTipTitle = ""
         '
         'S_sp2
         '
