@@ -86,7 +86,7 @@ Public Class S_sp2
 
         For index = 0 To 9
             If AtaUse(index) = 1 Then
-                SetPic(PicBk(index), AtaGam(index))
+                SetPicImage(PicBk(index), AtaGam(index))
             End If
         Next
         For index = 0 To 9
@@ -122,7 +122,7 @@ Err_:
         End If
         Me.Close()
     End Sub
-    Private Sub SetPic(ByVal pb As PictureBox, ByVal path As String)
+    Private Sub SetPicImage(ByVal pb As PictureBox, ByVal path As String)
         Dim old As Image = pb.Image
         Using img As Image = Image.FromFile(path)
             pb.Image = New Bitmap(img)
@@ -186,7 +186,7 @@ Err_:
             If CltureFlg Then
                 Me.LB11.Text = "File name : " & AtaGam(Gindex)
                 Me.LB12.Text = "File size : " & Format(FileLen(AtaGam(Gindex)), "#,###") & " Byte"
-                SetPic(PIC99, AtaGam(Gindex))
+                SetPicImage(PIC99, AtaGam(Gindex))
                 lngW = PIC99.Width - 2
                 ' PIC99 auto-sizes to the image and has a one-pixel FixedSingle border on each
                 ' side, so subtracting 2 gives the image's own pixel size. For example, an 800×600
@@ -199,7 +199,7 @@ Err_:
             Else
                 Me.LB11.Text = "ファイル名 : " & AtaGam(Gindex)
                 Me.LB12.Text = "ファイルサイズ : " & Format(FileLen(AtaGam(Gindex)), "#,###") & " Byte"
-                SetPic(PIC99, AtaGam(Gindex))
+                SetPicImage(PIC99, AtaGam(Gindex))
                 lngW = PIC99.Width - 2
                 lngH = PIC99.Height - 2
                 Me.LB13.Text = CStr(lngW) & "×" & CStr(lngH)
@@ -222,7 +222,7 @@ Err_:
             .RestoreDirectory = True
             If Openfile1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Try
-                    SetPic(PicBk(Gindex), Openfile1.FileName)
+                    SetPicImage(PicBk(Gindex), Openfile1.FileName)
                     AtaGam(Gindex) = Openfile1.FileName
                     AtaUse(Gindex) = 1
                 Catch ex As Exception

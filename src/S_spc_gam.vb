@@ -120,13 +120,13 @@ Public Class S_spc_gam
             If OpfClg.ShowDialog = Windows.Forms.DialogResult.OK Then
                 A_main.BkSpGamFl(Gindex) = OpfClg.FileName
                 BkSpUse(Gindex) = 1
-                LoadPicImage(PicBk(Gindex), A_main.BkSpGamFl(Gindex))
+                SetPicImage(PicBk(Gindex), A_main.BkSpGamFl(Gindex))
             End If
         End With
         Application.DoEvents()
     End Sub
 
-    Private Sub LoadPicImage(ByVal pic As PictureBox, ByVal path As String)
+    Private Sub SetPicImage(ByVal pic As PictureBox, ByVal path As String)
         Dim oldImg As Image = pic.Image
         Using src As Image = System.Drawing.Bitmap.FromFile(path)
             pic.Image = New Bitmap(src)
@@ -164,7 +164,7 @@ Public Class S_spc_gam
                 LB11.Text = "File name : " & A_main.BkSpGamFl(Gindex)
                 ' "#,###" groups thousands, e.g. 1234567 becomes "1,234,567".
                 LB12.Text = "File size : " & Format(FileLen(A_main.BkSpGamFl(Gindex)), "#,###") & " Byte"
-                LoadPicImage(PIC99, A_main.BkSpGamFl(Gindex))
+                SetPicImage(PIC99, A_main.BkSpGamFl(Gindex))
                 ' PIC99 holds the image only to read its pixel size, e.g. 800×600.
                 W = PIC99.Image.Width
                 H = PIC99.Image.Height
@@ -173,7 +173,7 @@ Public Class S_spc_gam
             Else
                 LB11.Text = "ファイル名 : " & A_main.BkSpGamFl(Gindex)
                 LB12.Text = "ファイルサイズ : " & Format(FileLen(A_main.BkSpGamFl(Gindex)), "#,###") & " Byte"
-                LoadPicImage(PIC99, A_main.BkSpGamFl(Gindex))
+                SetPicImage(PIC99, A_main.BkSpGamFl(Gindex))
                 W = PIC99.Image.Width
                 H = PIC99.Image.Height
                 LB13.Text = W & "×" & H
@@ -228,9 +228,9 @@ Public Class S_spc_gam
             ' A cleared slot holds "", which fails this check, so it is marked unused rather than
             ' loaded.
             If System.IO.File.Exists(A_main.BkSpGamFl(L1)) Then
-                LoadPicImage(PicBk(L1), A_main.BkSpGamFl(L1))
+                SetPicImage(PicBk(L1), A_main.BkSpGamFl(L1))
 
-                LoadPicImage(PIC99, A_main.BkSpGamFl(L1))
+                SetPicImage(PIC99, A_main.BkSpGamFl(L1))
                 Dim W = PIC99.Image.Width
                 Dim H = PIC99.Image.Height
                 ' Same aspect scaling as in FileProHyo: 240 * 600 / 800 = 180.
