@@ -38,24 +38,24 @@ Public Class S_sp4
     End Sub
     Private Sub CmdS0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS0.Click
         Using ofs As New OpenFileDialog
-        With ofs
-            If BackGamFNM <> "" Then
-                .InitialDirectory = System.IO.Path.GetDirectoryName(BackGamFNM)
-            End If
-            If CltureFlg = True Then
-                .Filter =
-                "Image file(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
-            Else
-                .Filter =
-                "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
-            End If
-            .FilterIndex = 1
-            .RestoreDirectory = True
-            If ofs.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                BackGamFNM = ofs.FileName
-                TXT1.Text = BackGamFNM
-            End If
-        End With
+            With ofs
+                If BackGamFNM <> "" Then
+                    .InitialDirectory = System.IO.Path.GetDirectoryName(BackGamFNM)
+                End If
+                If CltureFlg = True Then
+                    .Filter =
+                    "Image file(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
+                Else
+                    .Filter =
+                    "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG"
+                End If
+                .FilterIndex = 1
+                .RestoreDirectory = True
+                If ofs.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    BackGamFNM = ofs.FileName
+                    TXT1.Text = BackGamFNM
+                End If
+            End With
         End Using
     End Sub
 

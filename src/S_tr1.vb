@@ -116,8 +116,7 @@ Public Class S_tr1
                 FLname5 = FLname5 & ".CSV"
             End If
 
-            ' An empty name has become ".CSV" and is
-            ' rejected here.
+            ' An empty name has become ".CSV" and is rejected here.
             If UCase$(FLname5) = ".CSV" Then
                 If CltureFlg = True Then
                     BB01 = MsgBox("No file name!", MsgBoxStyle.Exclamation, "Caution")
