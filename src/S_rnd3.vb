@@ -484,9 +484,8 @@ L0:
         Else
             tmp = MsgBox("設定を登録しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "確認")
         End If
-        ' 6 is the Yes result. The strip is rebuilt before saving, so DRM_PICT_SAVE writes the
-        ' current images.
-        If tmp = 6 Then
+        ' The strip is rebuilt before saving, so DRM_PICT_SAVE writes the current images.
+        If tmp = vbYes Then
             Drm_Pict_Set()
             If PUT_CANCEL = True Then
                 PUT_CANCEL = False                'ドラム作成失敗によるキャンセルルーチン

@@ -293,8 +293,7 @@ Public Class S_rnd4
         Else
             ua = MsgBox("設定を登録しますか？", vbExclamation + vbYesNo, "確認")
         End If
-        ' 6 is the Yes result; any other answer leaves without saving.
-        If ua <> 6 Then Exit Sub
+        If ua <> vbYes Then Exit Sub
 
         ' Using the stop button requires mouse use, so mouse use is forced on. This must run
         ' before up_data so the forced value is saved.

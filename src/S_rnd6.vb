@@ -84,8 +84,7 @@ er:
                 ms1 = "Set sound not to be used in Surotto."
                 ms2 = "May I?"
                 a = MsgBox(ms1 & vbCrLf & ms2, 4 + 64, "Change Settings")
-                ' 6 is the Yes answer of the 4 (Yes/No) message box.
-                If a = 6 Then
+                If a = vbYes Then
                     音使用 = False
                     Call KanSet1()
                     a = MsgBox("Sound is set to not use!", 64, "Confirmation of settings")
@@ -99,7 +98,7 @@ er:
                 ms1 = "すろろっとでサウンドを使用しないに設定します。"
                 ms2 = "よろしいですか？"
                 a = MsgBox(ms1 & vbCrLf & ms2, 4 + 64, "設定の変更")
-                If a = 6 Then
+                If a = vbYes Then
                     音使用 = False
                     Call KanSet1()
                     a = MsgBox("サウンドを使用しないに設定しました！", 64, "設定の確認")
@@ -279,7 +278,7 @@ er:
             a = MsgBox(ms, 4 + 64, "確認")
         End If
         ' Any answer but Yes leaves the data unsaved and the dialog open.
-        If a <> 6 Then
+        If a <> vbYes Then
             Exit Sub
         End If
 

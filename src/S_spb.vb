@@ -132,8 +132,7 @@ Public Class S_spb
         Else
             R1 = MsgBox("設定を登録しますか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
         End If
-        ' 6 is the Yes result; any other answer leaves without saving.
-        If R1 <> 6 Then Exit Sub
+        If R1 <> vbYes Then Exit Sub
         '
         If 標準位置初期化 Then
             ' PreDrm_H appears only as the old size in the rebuild message below, where 999 shows

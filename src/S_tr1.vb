@@ -292,8 +292,7 @@ Public Class S_tr1
             BB01 = MsgBox("設定を登録しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
         End If
 
-        ' 7 is vbNo.
-        If BB01 = 7 Then Exit Sub
+        If BB01 = vbNo Then Exit Sub
 
         If OP1.Checked = True Then
             LogUse = True

@@ -243,8 +243,7 @@ Public Class Sltmain
                     ret = MsgBox("強制終了しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "確認")
                 End If
 
-                ' 6 is the Yes result.
-                If ret = 6 Then
+                If ret = vbYes Then
                     ' FcEnd makes every running drum loop exit at its next tick and makes DRM_Stop
                     ' skip its result handling; DRM_Start then closes the form once the loops have
                     ' returned (under Mono a closed dialog is disposed at once, and the loops' DoEvents
