@@ -605,11 +605,9 @@ ER_RTN:
         Dim Ans As Long
         FileClose(FP)
         If CltureFlg Then
-            ' Style 0 + 48 + 0 means an OK button only, the exclamation icon, and the first button
-            ' as the default.
-            Ans = MsgBox("Data is incorrect.(kakurnd1)", 0 + 48 + 0, "FileRead")
+            Ans = MsgBox("Data is incorrect.(kakurnd1)", vbOKOnly + vbExclamation, "FileRead")
         Else
-            Ans = MsgBox("データが不正です。(kakurnd1)", 0 + 48 + 0, "FileRead")
+            Ans = MsgBox("データが不正です。(kakurnd1)", vbOKOnly + vbExclamation, "FileRead")
         End If
 
     End Sub ':環境設定読み込み
@@ -639,9 +637,9 @@ ER_RTN:
         Dim Ans As Long
         FileClose(FP)
         If CltureFlg Then
-            Ans = MsgBox("Data is incorrect.(kakurnd1)", 0 + 48 + 0, "FileWrite")
+            Ans = MsgBox("Data is incorrect.(kakurnd1)", vbOKOnly + vbExclamation, "FileWrite")
         Else
-            Ans = MsgBox("データが不正です。(kakurnd1)", 0 + 48 + 0, "FileWrite")
+            Ans = MsgBox("データが不正です。(kakurnd1)", vbOKOnly + vbExclamation, "FileWrite")
         End If
 
     End Sub
@@ -702,9 +700,9 @@ ER_RTN:
         Dim Ans As Long
         FileClose(FP)
         If CltureFlg Then
-            Ans = MsgBox("Data is incorrect.(kakurnd2)", 0 + 48 + 0, "FileRead")
+            Ans = MsgBox("Data is incorrect.(kakurnd2)", vbOKOnly + vbExclamation, "FileRead")
         Else
-            Ans = MsgBox("データが不正です。(kakurnd2)", 0 + 48 + 0, "FileRead")
+            Ans = MsgBox("データが不正です。(kakurnd2)", vbOKOnly + vbExclamation, "FileRead")
         End If
 
     End Sub ':環境設定読み込み
@@ -726,9 +724,9 @@ ER_RTN:
 ER_RTN:
         Dim Ans As Long
         If CltureFlg Then
-            Ans = MsgBox("Data is incorrect.(Arbitrary probability)", 0 + 48 + 0, "Arbitrary probability initialization")
+            Ans = MsgBox("Data is incorrect.(Arbitrary probability)", vbOKOnly + vbExclamation, "Arbitrary probability initialization")
         Else
-            Ans = MsgBox("データが不正です。(任意確率)", 0 + 48 + 0, "任意確率初期化")
+            Ans = MsgBox("データが不正です。(任意確率)", vbOKOnly + vbExclamation, "任意確率初期化")
         End If
 
     End Sub
@@ -759,9 +757,9 @@ ER_RTN:
         Dim Ans As Long
         FileClose(FP)
         If CltureFlg Then
-            Ans = MsgBox("Data is incorrect.(kakurnd2)", 0 + 48 + 0, "FileWrite")
+            Ans = MsgBox("Data is incorrect.(kakurnd2)", vbOKOnly + vbExclamation, "FileWrite")
         Else
-            Ans = MsgBox("データが不正です。(kakurnd2)", 0 + 48 + 0, "FileWrite")
+            Ans = MsgBox("データが不正です。(kakurnd2)", vbOKOnly + vbExclamation, "FileWrite")
         End If
 
     End Sub

@@ -84,9 +84,9 @@ PGER:
 PGER:
         FileClose(fn)
         If A_start.CltureFlg Then
-            msg = MsgBox("Unable to clear log!", 48 + 0, "log clear")
+            msg = MsgBox("Unable to clear log!", vbExclamation, "log clear")
         Else
-            msg = MsgBox("ログのクリアができません！", 48 + 0, "log clear")
+            msg = MsgBox("ログのクリアができません！", vbExclamation, "log clear")
         End If
     End Sub
 End Class

@@ -288,8 +288,7 @@ Public Class S_rnd4
         Dim ua As Long
 
         If A_start.CltureFlg = True Then
-            ' 4 + 32 is Yes/No with the question icon.
-            ua = MsgBox("Do you want to save your settings?", 4 + 32, "Confirm")
+            ua = MsgBox("Do you want to save your settings?", vbYesNo + vbQuestion, "Confirm")
         Else
             ua = MsgBox("設定を登録しますか？", vbExclamation + vbYesNo, "確認")
         End If

@@ -79,29 +79,29 @@ er:
                 ms1 = "Loading Err!"
                 ms2 = "Check the sound environment."
                 ms3 = "(Speaker is disconnected, etc.)"
-                a = MsgBox(ms1 & vbCrLf & ms2 & vbCrLf & ms3, 16, "Error")   '（トラブルシューティング
+                a = MsgBox(ms1 & vbCrLf & ms2 & vbCrLf & ms3, vbCritical, "Error")   '（トラブルシューティング
 
                 ms1 = "Set sound not to be used in Surotto."
                 ms2 = "May I?"
-                a = MsgBox(ms1 & vbCrLf & ms2, 4 + 64, "Change Settings")
+                a = MsgBox(ms1 & vbCrLf & ms2, vbYesNo + vbInformation, "Change Settings")
                 If a = vbYes Then
                     音使用 = False
                     Call KanSet1()
-                    a = MsgBox("Sound is set to not use!", 64, "Confirmation of settings")
+                    a = MsgBox("Sound is set to not use!", vbInformation, "Confirmation of settings")
                 End If
             Else
                 ms1 = "Loading Err!"
                 ms2 = "サウンドの環境を確認してください。"
                 ms3 = "(スピーカーがはずれている等)"
-                a = MsgBox(ms1 & vbCrLf & ms2 & vbCrLf & ms3, 16, "エラー")   '（トラブルシューティング
+                a = MsgBox(ms1 & vbCrLf & ms2 & vbCrLf & ms3, vbCritical, "エラー")   '（トラブルシューティング
 
                 ms1 = "すろろっとでサウンドを使用しないに設定します。"
                 ms2 = "よろしいですか？"
-                a = MsgBox(ms1 & vbCrLf & ms2, 4 + 64, "設定の変更")
+                a = MsgBox(ms1 & vbCrLf & ms2, vbYesNo + vbInformation, "設定の変更")
                 If a = vbYes Then
                     音使用 = False
                     Call KanSet1()
-                    a = MsgBox("サウンドを使用しないに設定しました！", 64, "設定の確認")
+                    a = MsgBox("サウンドを使用しないに設定しました！", vbInformation, "設定の確認")
                 End If
             End If
 
@@ -228,13 +228,13 @@ er:
             s1 = "Volume cannot be set!"
             s2 = "Open Audio Devices under Sound in the Control Panel."
             s3 = "Adjust the system volume in the Advanced Settings of Adjustment."
-            a = MsgBox(s1 & vbCrLf & s2 & vbCrLf & s3, 48, "Volume setting")
+            a = MsgBox(s1 & vbCrLf & s2 & vbCrLf & s3, vbExclamation, "Volume setting")
         Else
             s1 = "ﾎﾞﾘｭｰﾑの設定ができません！"
             s2 = "ｺﾝﾄﾛｰﾙﾊﾟﾈﾙのｻｳﾝﾄﾞのｵｰﾃﾞｨｵﾃﾞﾊﾞｲｽで"
             s3 = "ｼｽﾃﾑの音量を調節するで"
             s4 = "詳細設定で調節してください。"
-            a = MsgBox(s1 & vbCrLf & s2 & vbCrLf & s3 & vbCrLf & s4, 48, "ボリューム設定")
+            a = MsgBox(s1 & vbCrLf & s2 & vbCrLf & s3 & vbCrLf & s4, vbExclamation, "ボリューム設定")
         End If
     End Sub
 
@@ -272,10 +272,10 @@ er:
         Dim a As Long
         If CltureFlg = True Then
             ms = "Do you want to save your settings?"
-            a = MsgBox(ms, 4 + 48, "Confirmation")
+            a = MsgBox(ms, vbYesNo + vbExclamation, "Confirmation")
         Else
             ms = "設定を登録しますか？"
-            a = MsgBox(ms, 4 + 64, "確認")
+            a = MsgBox(ms, vbYesNo + vbInformation, "確認")
         End If
         ' Any answer but Yes leaves the data unsaved and the dialog open.
         If a <> vbYes Then
@@ -286,9 +286,9 @@ er:
         Call KanSet3()
 
         If CltureFlg = True Then
-            a = MsgBox("Saved.", 64, "Result")
+            a = MsgBox("Saved.", vbInformation, "Result")
         Else
-            a = MsgBox("登録しました。", 64, "結果")
+            a = MsgBox("登録しました。", vbInformation, "結果")
         End If
 
         Me.Close()
@@ -300,10 +300,10 @@ er:
 
         If CltureFlg = True Then
             s1 = "Data is incorrect."
-            a1 = MsgBox(s1, 48, "Error")
+            a1 = MsgBox(s1, vbExclamation, "Error")
         Else
             s1 = "データが不正です。"
-            a1 = MsgBox(s1, 48, "登録エラー")
+            a1 = MsgBox(s1, vbExclamation, "登録エラー")
         End If
 
         Me.Close()

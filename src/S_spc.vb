@@ -71,7 +71,7 @@ Public Class S_spc
             LMSG3.Left = LMSG2.Left
             LMSG4.Left = LMSG2.Left
         Catch ex As Exception
-            MsgBox(ex.Message, 48, "LOAD ERR")
+            MsgBox(ex.Message, vbExclamation, "LOAD ERR")
         End Try
     End Sub
     Private Sub Gamhyo()
