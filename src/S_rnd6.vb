@@ -242,18 +242,13 @@ er:
         ' The flag changes only on clicks, not when playback ends, so the button reads STOP until
         ' clicked again.
         If TstR1 = False Then
-            TstR1 = True
-            CmdTst.Text = "STOP"
-            ' Plays the highlighted row's file without waiting for it to finish.
+            ' Plays the highlighted row's file without waiting for it to finish. A file that cannot
+            ' be played leaves the button as it was.
             Try
                 My.Computer.Audio.Play(Txtx(S_IK).Text, AudioPlayMode.Background)
+                TstR1 = True
+                CmdTst.Text = "STOP"
             Catch ex As Exception
-                TstR1 = False
-                If CltureFlg = True Then
-                    CmdTst.Text = "Test"
-                Else
-                    CmdTst.Text = "テスト"
-                End If
             End Try
         Else
             TstR1 = False
