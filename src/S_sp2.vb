@@ -264,23 +264,15 @@ L0:
 
             If ofd.ShowDialog() = DialogResult.OK Then
 
-                Dim bmp As Bitmap = Nothing
                 Try
-                    bmp = LoadCopy(ofd.FileName)
-                Catch ex As Exception
-                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "LOAD ERR")
-                End Try
-
-                If bmp IsNot Nothing Then
+                    SetPicImage(PicBk(Gindex), ofd.FileName)
                     AtaGam(Gindex) = ofd.FileName
 
                     ' Marking the slot used lets FileProHyo, called next, show the new file.
                     AtaUse(Gindex) = 1
-
-                    Dim old As Image = PicBk(Gindex).Image
-                    PicBk(Gindex).Image = bmp
-                    If old IsNot Nothing Then old.Dispose()
-                End If
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "LOAD ERR")
+                End Try
 
             End If
 
