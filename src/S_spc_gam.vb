@@ -283,11 +283,7 @@ L0:
                 Else
                     ' The slot name in this message is always English, even when the rest of the
                     ' text is Japanese.
-                    Dim EngS(3) As String
-                    EngS(0) = "Standby"
-                    EngS(1) = "Action"
-                    EngS(2) = "Reach"
-                    EngS(3) = "Hit"
+                    Dim EngS() As String = {"Standby", "Action", "Reach", "Hit"}
                     If A_start.CltureFlg = True Then
                         RESU = MsgBox("Cannot confirm Background image! " & "(" & EngS(I) & ")" & vbCrLf & "Please set a background image.", MsgBoxStyle.Exclamation, "ERROR")
                     Else
