@@ -91,7 +91,7 @@ Public Class StartTests
         Dim menus As String() = Xdo("search --onlyvisible --name ""^SLLOT$""")
         Dim program = StartProgram(home)
         Try
-            Xdo("search --sync --name ""Operating environment"" windowfocus --sync key Return")
+            Xdo("search --sync --onlyvisible --name ""Operating environment"" sleep 1 windowfocus --sync key Return")
             Dim menu As String = Nothing
             For tries = 1 To 150
                 menu = Xdo("search --onlyvisible --name ""^SLLOT$""").Except(menus).FirstOrDefault()
