@@ -782,9 +782,7 @@ ER_RTN:
             Exit Function
         End If
         Dim GAZO As Bitmap
-        Using SRC As Image = Image.FromFile(PFNM(0))
-            GAZO = New Bitmap(SRC)
-        End Using
+        GAZO = LoadCopy(PFNM(0))
         GetDrmTrs = GAZO.GetPixel(0, 0)
         GAZO.Dispose()
     End Function
@@ -803,9 +801,7 @@ ER_RTN:
             Exit Function
         End If
         Dim GAZO As Bitmap
-        Using SRC As Image = Image.FromFile(D1)
-            GAZO = New Bitmap(SRC)
-        End Using
+        GAZO = LoadCopy(D1)
         ' Samples the pixel at (1,1). GetPixel throws for an image only one pixel wide or high.
         GetFrmTrs = GAZO.GetPixel(1, 1)
         GAZO.Dispose()

@@ -11,6 +11,22 @@ Module A_uty
     Public nStart, nEnd As Long
     Public FcEnd As Boolean
     ''' <summary>
+    ''' Loads a copy of an image file, so the file is released at once.
+    ''' </summary>
+    Function LoadCopy(ByVal fname As String) As Bitmap
+        Using src As Image = Image.FromFile(fname)
+            Return New Bitmap(src)
+        End Using
+    End Function
+    ''' <summary>
+    ''' Shows a copy of an image file in a picture box and disposes the image it showed before.
+    ''' </summary>
+    Sub SetPicImage(ByVal pb As PictureBox, ByVal fname As String)
+        Dim old As Image = pb.Image
+        pb.Image = LoadCopy(fname)
+        If old IsNot Nothing Then old.Dispose()
+    End Sub
+    ''' <summary>
     ''' Busy-waits until more than NM milliseconds have passed on the timeGetTime clock, or until
     ''' FcEnd is set. It always returns True.
     ''' </summary>

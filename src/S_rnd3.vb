@@ -157,9 +157,7 @@ Public Class S_rnd3
             End If
 
             If Gexists(j) Then
-                Dim SrcImg As Image = Image.FromFile(A_main.PFNM(j))
-                PicBk(j).Image = New Bitmap(SrcImg)
-                SrcImg.Dispose()
+                PicBk(j).Image = LoadCopy(A_main.PFNM(j))
             Else
                 PicBk(j).Image = Nothing
             End If
@@ -291,9 +289,7 @@ L0:
             ' PFNM changes only on OK. Cancel keeps the previous file.
             If od1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 A_main.PFNM(Gindex) = od1.FileName
-                Using SrcImg As Image = Image.FromFile(A_main.PFNM(Gindex))
-                    PicBk(Gindex).Image = New Bitmap(SrcImg)
-                End Using
+                PicBk(Gindex).Image = LoadCopy(A_main.PFNM(Gindex))
             End If
         End With
 
@@ -314,9 +310,7 @@ L0:
         HUnm = Microsoft.VisualBasic.Right(Fnam5, 3)
         ImgTyp = HUnm.ToUpper
 
-        Using SrcImg As Image = Image.FromFile(Fnam5)
-            DrawSource = New Bitmap(SrcImg)
-        End Using
+        DrawSource = LoadCopy(Fnam5)
         Picgra = Graphics.FromImage(DrawSource)
 
         Tsm(0) = New Imaging.ColorMap()
@@ -338,9 +332,7 @@ L0:
             Return DrawSource
         Else
             DrawSource.Dispose()
-            Using SrcImg2 As Image = Image.FromFile(Fnam5)
-                BitMap1 = New Bitmap(SrcImg2)
-            End Using
+            BitMap1 = LoadCopy(Fnam5)
             Return BitMap1
         End If
     End Function

@@ -282,18 +282,6 @@ L0:
 
     End Sub
 
-    Private Function LoadCopy(ByVal fname As String) As Bitmap
-        Using src As Image = Image.FromFile(fname)
-            Return New Bitmap(src)
-        End Using
-    End Function
-
-    Private Sub SetPicImage(ByVal pb As PictureBox, ByVal fname As String)
-        Dim old As Image = pb.Image
-        pb.Image = LoadCopy(fname)
-        If old IsNot Nothing Then old.Dispose()
-    End Sub
-
     Private Sub CmdUpd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdUpd.Click
 
         ' Any error while saving shows a message and closes the dialog.

@@ -311,10 +311,8 @@ EER1:
     End Function
 
     Private Sub SetFimage(ByVal path As String)
-        Dim src As Image = Image.FromFile(path)
         Dim old As Image = Fimage
-        Fimage = New System.Drawing.Bitmap(src)
-        src.Dispose()
+        Fimage = LoadCopy(path)
         If Not old Is Nothing Then old.Dispose()
     End Sub
     'S_spb ふぉーむ

@@ -296,12 +296,4 @@ L0:
         Dispose()
     End Sub
 
-    Private Sub SetPicImage(ByVal Pic As PictureBox, ByVal FNM As String)
-        Dim OldImg As System.Drawing.Image = Pic.Image
-        Using Img As System.Drawing.Image = System.Drawing.Image.FromFile(FNM)
-            Pic.Image = New Bitmap(Img)
-        End Using
-        If OldImg IsNot Nothing Then OldImg.Dispose()
-    End Sub
-
 End Class

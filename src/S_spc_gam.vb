@@ -126,14 +126,6 @@ Public Class S_spc_gam
         Application.DoEvents()
     End Sub
 
-    Private Sub SetPicImage(ByVal pic As PictureBox, ByVal path As String)
-        Dim oldImg As Image = pic.Image
-        Using src As Image = System.Drawing.Bitmap.FromFile(path)
-            pic.Image = New Bitmap(src)
-        End Using
-        If oldImg IsNot Nothing Then oldImg.Dispose()
-    End Sub
-
     Private Sub FileProHyo()
 
         If A_start.CltureFlg = True Then

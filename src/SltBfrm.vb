@@ -26,36 +26,30 @@ Public Class SltBfrm
             PIC0.Top = 0
             PIC0.Width = FormSizeX
             PIC0.Height = FormSizeY
-            PIC0.Image = CopyImage(BkSpGamFl(0))
+            PIC0.Image = LoadCopy(BkSpGamFl(0))
 
             PIC1.Left = 0
             PIC1.Top = 0
             PIC1.Width = FormSizeX
             PIC1.Height = FormSizeY
-            PIC1.Image = CopyImage(BkSpGamFl(1))
+            PIC1.Image = LoadCopy(BkSpGamFl(1))
 
             PIC2.Left = 0
             PIC2.Top = 0
             PIC2.Width = FormSizeX
             PIC2.Height = FormSizeY
-            PIC2.Image = CopyImage(BkSpGamFl(2))
+            PIC2.Image = LoadCopy(BkSpGamFl(2))
 
             PIC3.Left = 0
             PIC3.Top = 0
             PIC3.Width = FormSizeX
             PIC3.Height = FormSizeY
-            PIC3.Image = CopyImage(BkSpGamFl(3))
+            PIC3.Image = LoadCopy(BkSpGamFl(3))
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "LOAD ERR")
         End Try
     End Sub
-
-    Private Shared Function CopyImage(path As String) As Bitmap
-        Using img As Image = Image.FromFile(path)
-            Return New Bitmap(img)
-        End Using
-    End Function
 
     Private Sub SltBfrm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         Me.Dispose()

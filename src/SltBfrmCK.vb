@@ -59,9 +59,7 @@ Public Class SltBfrmCK
         Dim BKEXTN As String = RAWEX.ToUpper
 
         Dim MovBmp As Image
-        Using SrcImg As Image = Image.FromFile(BkSpGamFl(BkGamNoCk))
-            MovBmp = New Bitmap(SrcImg)
-        End Using
+        MovBmp = LoadCopy(BkSpGamFl(BkGamNoCk))
         Dim g As Graphics
         g = Graphics.FromImage(MovBmp)
 
@@ -83,9 +81,7 @@ Public Class SltBfrmCK
         Else
             TrsFlg = False
             MovBmp.Dispose()
-            Using SrcImg2 As Image = Image.FromFile(BkSpGamFl(BkGamNoCk))
-                BkImage = New Bitmap(SrcImg2)
-            End Using
+            BkImage = LoadCopy(BkSpGamFl(BkGamNoCk))
         End If
     End Sub
 

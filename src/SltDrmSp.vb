@@ -473,9 +473,7 @@ Public Class SltDrmSp
 
         If GamTrsLv = 0 Then
             Me.BackgroundImageLayout = ImageLayout.Stretch
-            Using bkImg As Image = Bitmap.FromFile(BackGamFNM)
-                Me.BackgroundImage = New Bitmap(bkImg)
-            End Using
+            Me.BackgroundImage = LoadCopy(BackGamFNM)
         End If
 
     End Sub
@@ -497,10 +495,7 @@ Public Class SltDrmSp
 
         '画像の設定
 
-        Dim DSET1 As Image
-        Using drmImg As Image = Bitmap.FromFile(SllotSagyouFolder & "\drmwork.bmp")
-            DSET1 = New Bitmap(drmImg)
-        End Using
+        Dim DSET1 As Image = LoadCopy(SllotSagyouFolder & "\drmwork.bmp")
 
         DRMG(0).Image = DSET1
         DRMG(1).Image = DSET1

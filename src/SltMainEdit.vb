@@ -207,9 +207,7 @@ Public Class SltMainEdit
         ' A background is loaded only at level 0; otherwise PIC1 keeps no image.
         If GamTrsLv = 0 Then
             PIC1.SizeMode = PictureBoxSizeMode.CenterImage
-            Using BackImg As Image = Image.FromFile(BackGamFNM)
-                PIC1.Image = New Bitmap(BackImg)
-            End Using
+            PIC1.Image = LoadCopy(BackGamFNM)
 
         End If
 

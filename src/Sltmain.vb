@@ -158,9 +158,7 @@ Public Class Sltmain
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable '□フレームを表示にする
             'メニューパネルON
             If Application.OpenForms.OfType(Of SltBfrm)().Any() Then
-                Using bkImg As Image = Image.FromFile(BkSpGamFl(0))
-                    Me.BackgroundImage = New Bitmap(bkImg)
-                End Using
+                Me.BackgroundImage = LoadCopy(BkSpGamFl(0))
                 SltBfrm.Visible = False
             End If
             Exit Sub
@@ -514,9 +512,7 @@ Public Class Sltmain
         If GamTrsLv = 0 Then
             '背景設定(貼り付け)
             Me.BackgroundImageLayout = ImageLayout.Stretch
-            Using bkImg As Image = Image.FromFile(BackGamFNM)
-                Me.BackgroundImage = New Bitmap(bkImg)
-            End Using
+            Me.BackgroundImage = LoadCopy(BackGamFNM)
         End If
         If IDnum = False Then
             CmdSample.Width = CType(wkx2, Integer)
@@ -757,11 +753,7 @@ Public Class Sltmain
                 ' path leaves StpFrshGam False, so DRM_Stop falls back to a plain timed wait.
                 If SD1 = SD2 And SD2 = SD3 Then
                     If Trim(AtaGam(SD1 - 1)) <> "" Then
-                        Dim oldImg As Image = PIC1.Image
-                        Using atImg As Image = Image.FromFile(AtaGam(SD1 - 1))
-                            PIC1.Image = New Bitmap(atImg)
-                        End Using
-                        If oldImg IsNot Nothing Then oldImg.Dispose()
+                        SetPicImage(PIC1, AtaGam(SD1 - 1))
                         StpFrshGam = True
                     Else
                         PIC1.Image = Nothing

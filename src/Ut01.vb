@@ -25,9 +25,7 @@ Public Class Ut01
                 Me.Height = GamH3
             End If
             Me.BackgroundImageLayout = ImageLayout.Stretch
-            Using img As Image = Image.FromFile(AtaGamFT)
-                Me.BackgroundImage = New System.Drawing.Bitmap(img)
-            End Using
+            Me.BackgroundImage = LoadCopy(AtaGamFT)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "LOAD ERR")
         End Try
