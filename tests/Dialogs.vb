@@ -63,9 +63,10 @@ Module Dialogs
             If f.GetType().Name = "DialogForm" Then ' Mono's file dialog: type the file name, press Open (Cancel for none)
                 ' Its file view makes thumbnails on a thread that waits for this one while it holds a lock that closing
                 ' the dialog takes too: stop that thread first, and press on a later tick.
+                Dim hidden = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
                 Dim view = f.Controls.OfType(Of ListView)().Single()
-                Dim maker = view.GetType().GetField("thumbCreator", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(view)
-                Dim stopped = maker?.GetType().GetField("stopped", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                Dim maker = view.GetType().GetField("thumbCreator", hidden).GetValue(view)
+                Dim stopped = maker?.GetType().GetField("stopped", hidden)
                 If stopped IsNot Nothing AndAlso Not stopped.GetValue(maker) Then stopped.SetValue(maker, True) : Return
                 If FileToPick Is Nothing Then CType(f.CancelButton, Button).PerformClick() : Return
                 f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileToPick
