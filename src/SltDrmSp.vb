@@ -1466,6 +1466,9 @@ ERROR_EXIT:
         DRMSTP2 = False
         DRMSTP3 = False
 
+        ' A run that changed the level is not accepted: MainRoll measures the new level before anything is saved.
+        If RollOk = False Then Exit Sub
+
         '-----最後にロールスピードとインタバルをセットする
         If DrmTstMode = 0 Or DrmTstMode = 1 Then
             ' Calibration modes persist the chosen level. Example RollLV 5 stores intervals 13, 14

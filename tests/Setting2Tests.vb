@@ -136,6 +136,21 @@ Public Class Setting2Tests
         Assert.Contains(If(CltureFlg, "Automatic setting OK", "自動設定OK"), Titles)
     End Sub
 
+    ' A first run too slow for the band (a busy machine) changes the level and measures again before it saves.
+    <Fact>
+    Sub SlowCalibrationRunIsMeasuredAgain()
+        RegisteredDataSet()
+        StartAnswering()
+        Dim drums = Screens.SltDrmSp
+        AddHandler drums.Drmg0.LocationChanged, Sub() If drums.LHYO3.Text.EndsWith(" 1") Then Threading.Thread.Sleep(30)
+        Dim screen = Screens.S_spa
+        ShowAndDo(screen, Sub()
+                              screen.CmdA.PerformClick()
+                              screen.CmdUpd.PerformClick()
+                          End Sub)
+        Assert.Contains(If(CltureFlg, "Automatic setting OK", "自動設定OK"), Titles)
+    End Sub
+
     ' Remote (S_tr8, Japanese menu): the settings are saved to kankyouj.dat, but with the demo ID remote stays off.
     <Fact>
     Sub RemoteStaysOffWithTheDemoId()
